@@ -1,0 +1,70 @@
+Namespace garmeria
+Partial Class GongLuGongCheng
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip_Page_DanDianYuan_Cal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Page_PolAndRec As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnClear As System.Windows.Forms.Button
+    Friend WithEvents BtnZuoBianPol As System.Windows.Forms.Button
+    Friend WithEvents BtnZuoBianRec As System.Windows.Forms.Button
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtQianDianY As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtQianDianX As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TxtFanngMiao As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFanngfen As System.Windows.Forms.TextBox
+    Friend WithEvents txtPingJu As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtFanngDu As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtAY As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtAX As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Page_DaDitoSiGong As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox_DaDiToSiGong As System.Windows.Forms.PictureBox
+    Friend WithEvents CustomDataGridView_DaDiToSiGong As garmeria.CustomDataGridView
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CustomDataGridView_DaDiToSiGong_zuanX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CustomDataGridView_DaDiToSiGong_zuanY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CustomDataGridView_DaDiToSiGong_JieGuoX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CustomDataGridView_DaDiToSiGong_JieGuoY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolStrip_DaDiTOSiGong As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton_dadiOrSiGong As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripCBXdaditosigong_dianOrAngle As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel8 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripdaditosigong_QiDianX As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel9 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripdaditosigong_QiDianY As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel10 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripdaditosigong_QianDianX As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel11 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripdaditosigong_QianDianY As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel12 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripdaditosigong_FangWuiDu As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel13 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripdaditosigong_FangWuiFen As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel14 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripdaditosigong_FangWuiMiao As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel15 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripCBXdaditosigong_ReadData As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripCBXdaditosigong_Cal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PictureBox_ZhuangHaoToZuoBiao As System.Windows.Forms.PictureBox
+    Friend WithEvents TABZuoBiao_DGV_XuHao As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TABZuoBiao_DGV_ZhaungHao As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TABZuoBiao_DGV_PianJu As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace
