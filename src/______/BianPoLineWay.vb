@@ -192,7 +192,7 @@ Public Class BianPoLineWay
         ' This point is added before the empty check, so NeiChaBianPo holds it even when False is
         ' returned.
         TempDemo.ID = 1 '首先添加硬路肩中点
-        NeiChaBianPo.DuanMianDian().Add(TempDemo)
+        NeiChaBianPo.DuanMianDian.Add(TempDemo)
 
         If Count() = 0 Then
             ErrorNum = BianPoError.BIANPONOTDUANMIAN
@@ -502,7 +502,7 @@ Public Class BianPoLineWay
             Dim TempGaoCha As Double
             '如果没有断面，跳出,
             With TempBianpo1
-                For i = 1 To .DuanMianDian().Count()
+                For i = 1 To .DuanMianDian.Count()
                     If System.Math.Abs(GaoCheng - .DuanMianDian(1).GaoCheng) <= System.Math.Abs(.DuanMianDian(i).GaoCheng - .DuanMianDian(1).GaoCheng) Then
                         noDuanMian = True
                         If System.Math.Abs(GaoCheng - .DuanMianDian(1).GaoCheng) < System.Math.Abs(.DuanMianDian(i).GaoCheng - .DuanMianDian(1).GaoCheng) Then

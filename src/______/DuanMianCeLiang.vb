@@ -817,6 +817,21 @@ Public Class DuanMianCeLiang
         FrmCurrSetPort.ShowDialog()
     End Sub
 
+    Private Sub FrmCurrSetPort_PortOK(ByVal NeedOpenPortName As PortAtt)
+        CurrPortatt = NeedOpenPortName
+        With CurrTotalStation
+            .PortName = CurrPortatt.PortName
+            .BaudRate = CurrPortatt.BaudRate
+            .DataBits = CurrPortatt.DataBits
+            .StopBits = CurrPortatt.StopBits
+            .Parity = CurrPortatt.Parity
+            .Handshake = CurrPortatt.Handshake
+            .TotalName = CurrPortatt.TotalName
+            .RecivePoint()
+        End With
+        FrmCurrSetPort.Close()
+    End Sub
+
     Private Sub MenuDuanKaiquanZhanYi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuDuanKaiquanZhanYi.Click
         CurrTotalStation.Close()
     End Sub

@@ -4,7 +4,7 @@ Namespace 公路计算程序
 Partial Public Class FrmGongLuInput
     Inherits System.Windows.Forms.Form
 
-    Private Delegate Sub NeedCheckFaceEventHandler()
+    Public Delegate Sub NeedCheckFaceEventHandler()
 
 #Region " 菜单事件 "
     ''' <summary>

@@ -12,8 +12,6 @@ Partial Public Class ZuoBiaoJiSuan
     Dim Deltaxy(1) As Double
     Private ToolXianYuan As New XianYuan
     Private WithEvents DanXianYuan As New XianYuanLineWay
-    Private CurrTotalStation As New TotalStationPort
-    Private FrmCurrSetPort As New ComSet
 
     ''' <summary>
     ''' This starting state is the same as the one RdnZenSuan_Click sets, so the form opens in

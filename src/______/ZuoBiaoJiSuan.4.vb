@@ -342,6 +342,21 @@ Partial Public Class ZuoBiaoJiSuan
         FrmCurrSetPort.ShowDialog()
     End Sub
 
+    Private Sub FrmCurrSetPort_PortOK(ByVal NeedOpenPortName As PortAtt) Handles FrmCurrSetPort.PortOK
+        CurrPortatt = NeedOpenPortName
+        With CurrTotalStation
+            .PortName = CurrPortatt.PortName
+            .BaudRate = CurrPortatt.BaudRate
+            .DataBits = CurrPortatt.DataBits
+            .StopBits = CurrPortatt.StopBits
+            .Parity = CurrPortatt.Parity
+            .Handshake = CurrPortatt.Handshake
+            .TotalName = CurrPortatt.TotalName
+            .RecivePoint()
+        End With
+        FrmCurrSetPort.Close()
+    End Sub
+
     Private Sub MenuDuanKaiquanZhanYi_Click(sender As Object, e As System.EventArgs) Handles MenuDuanKaiquanZhanYi.Click
         CurrTotalStation.Close()
     End Sub

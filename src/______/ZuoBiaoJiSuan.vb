@@ -96,13 +96,13 @@ Partial Public Class ZuoBiaoJiSuan
 
     '单条线元
     '当前操作的全站仪端口
-    Private WithEvents CurrTotalStation As TotalStationPort
+    Private WithEvents CurrTotalStation As New TotalStationPort
     ''' <summary>
     ''' WithEvents means any Handles clause for this form is attached to whatever instance is
     ''' assigned here. Assigning a new instance moves those handlers to it, and assigning Nothing
     ''' detaches them.
     ''' </summary>
-    Private WithEvents FrmCurrSetPort As ComSet
+    Private WithEvents FrmCurrSetPort As New ComSet
     ''' <summary>
     ''' This field is not WithEvents, so handlers for its events cannot be declared with Handles.
     ''' </summary>

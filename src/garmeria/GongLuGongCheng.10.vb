@@ -209,7 +209,7 @@ Partial Public Class GongLuGongCheng
     End Sub
 
 
-    Private WithEvents DanXianYuan As XianYuanLineWay '作为对象使用，并不是单个的线元，而是线元的集合
+    Private WithEvents DanXianYuan As New XianYuanLineWay '作为对象使用，并不是单个的线元，而是线元的集合
 
     Private Sub ToolStrip_Page_DanDianYuan_QieHuan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip_Page_DanDianYuan_QieHuan.Click
 

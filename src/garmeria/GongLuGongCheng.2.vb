@@ -54,7 +54,6 @@ Partial Public Class GongLuGongCheng
     Private MinY As Double = 99999
     Private DadiToSiGongFalg As Boolean = True
 
-    Private DanXianYuan As New XianYuanLineWay
     Private DanXianYuanCalFlag As Boolean = True
 
     ''' <summary>

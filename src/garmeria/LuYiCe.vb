@@ -16,6 +16,8 @@ Public Enum LocationOfWay
     ''' 第二缓和曲线
     ''' </summary>
     DiErHuanQu = 3
+    JieTiQuXian = 1
+    FanJieTiQuXian = 3
 End Enum
 
 Public Enum XuanZhuanFangSi
@@ -61,5 +63,9 @@ Public Enum DuanMianGeShi
     PJueDuiGXiangDui = 2
     PXiangDuiGJueDui = 3
     PXiangDuiGXiangDui = 4
+    高程有距离 = 1
+    相对高差相对距离 = 2
+    相对高差总距离 = 3
+    相对高差相对中点 = 4
 End Enum
 End Namespace
