@@ -225,9 +225,9 @@ Friend Class CheckZuCe
         If cInitKey Is Nothing Then
             cInitKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(HIGHWAY_MAIN_KEY)
         End If
-        cInitKey.SetValue(HIGHWAY_KEY_ALOW_TIME, Me.SiYongCiSu, Microsoft.Win32.RegistryValueKind.Unknown)
+        cInitKey.SetValue(HIGHWAY_KEY_ALOW_TIME, Me.SiYongCiSu)
         cInitKey.SetValue(HIGHWAY_KEY_USE_MODE, Me.ZuCeFangSi, Microsoft.Win32.RegistryValueKind.String)
-        cInitKey.SetValue(HIGHWAY_KEY_ALOW, Me.ZuCeMa, Microsoft.Win32.RegistryValueKind.Unknown)
+        cInitKey.SetValue(HIGHWAY_KEY_ALOW, Me.ZuCeMa)
     End Sub
 
     Friend Function CheckMe() As Boolean

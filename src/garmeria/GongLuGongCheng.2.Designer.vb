@@ -313,7 +313,6 @@ Partial Class GongLuGongCheng
         '
         'DGV_PingJiaoDian
         '
-        Me.DGV_PingJiaoDian.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_PingJiaoDian.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -325,6 +324,7 @@ Partial Class GongLuGongCheng
         Me.DGV_PingJiaoDian.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.DGV_PingJiaoDian.ColumnHeadersHeight = 25
         Me.DGV_PingJiaoDian.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn34, Me.DataGridViewTextBoxColumn35, Me.DataGridViewTextBoxColumn36, Me.DataGridViewTextBoxColumn37, Me.DataGridViewTextBoxColumn38, Me.DataGridViewTextBoxColumn39, Me.DataGridViewTextBoxColumn40, Me.DataGridViewTextBoxColumn41, Me.Column4, Me.Column5})
+        Me.DGV_PingJiaoDian.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_PingJiaoDian.ContextMenuStrip = Me.RightClickMenu
         Me.DGV_PingJiaoDian.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DGV_PingJiaoDian.EnableHeadersVisualStyles = False
@@ -460,7 +460,6 @@ Partial Class GongLuGongCheng
         '
         'DGV_XianYuan
         '
-        Me.DGV_XianYuan.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_XianYuan.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle13.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -473,6 +472,7 @@ Partial Class GongLuGongCheng
         Me.DGV_XianYuan.ColumnHeadersHeight = 25
         Me.DGV_XianYuan.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.DGV_XianYuan.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DGV_XianYuan_XuHao, Me.DGV_XianYuan_QiZhuangHao, Me.DGV_XianYuan_QiX, Me.DGV_XianYuan_QiY, Me.DGV_XianYuan_QiFangWei, Me.DGV_XianYuan_QiR, Me.DGV_XianYuan_ZhongR, Me.DGV_XianYuan_Chang})
+        Me.DGV_XianYuan.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_XianYuan.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle14.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle14.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
@@ -573,7 +573,6 @@ Partial Class GongLuGongCheng
         '
         'DGV_SuQuXian
         '
-        Me.DGV_SuQuXian.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_SuQuXian.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle18.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle18.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -585,6 +584,7 @@ Partial Class GongLuGongCheng
         Me.DGV_SuQuXian.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle18
         Me.DGV_SuQuXian.ColumnHeadersHeight = 25
         Me.DGV_SuQuXian.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn30, Me.DataGridViewTextBoxColumn31, Me.DataGridViewTextBoxColumn32, Me.DataGridViewTextBoxColumn33})
+        Me.DGV_SuQuXian.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_SuQuXian.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle19.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle19.BackColor = System.Drawing.SystemColors.Window
@@ -676,7 +676,6 @@ Partial Class GongLuGongCheng
         '
         'DGV_ZuoChaoGao
         '
-        Me.DGV_ZuoChaoGao.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_ZuoChaoGao.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle25.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle25.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -689,6 +688,7 @@ Partial Class GongLuGongCheng
         Me.DGV_ZuoChaoGao.ColumnHeadersHeight = 25
         Me.DGV_ZuoChaoGao.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.DGV_ZuoChaoGao.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DGV_ZuoChaoGao_XuHao, Me.DGV_ZuoChaoGao_ZhuangHao, Me.DGV_ZuoChaoGao_Kuan, Me.DGV_ZuoChaoGao_PoDu})
+        Me.DGV_ZuoChaoGao.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_ZuoChaoGao.ContextMenuStrip = Me.RightClickMenu
         Me.DGV_ZuoChaoGao.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DGV_ZuoChaoGao.EnableHeadersVisualStyles = False
@@ -740,7 +740,6 @@ Partial Class GongLuGongCheng
         '
         'DGV_YouChaoGao
         '
-        Me.DGV_YouChaoGao.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_YouChaoGao.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle28.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle28.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -753,6 +752,7 @@ Partial Class GongLuGongCheng
         Me.DGV_YouChaoGao.ColumnHeadersHeight = 25
         Me.DGV_YouChaoGao.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.DGV_YouChaoGao.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DGV_YouChaoGao_XuHao, Me.DGV_YouChaoGao_ZhuangHao, Me.DGV_YouChaoGao_Kuan, Me.DGV_YouChaoGao_PoDu})
+        Me.DGV_YouChaoGao.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_YouChaoGao.ContextMenuStrip = Me.RightClickMenu
         Me.DGV_YouChaoGao.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DGV_YouChaoGao.EnableHeadersVisualStyles = False
@@ -835,7 +835,6 @@ Partial Class GongLuGongCheng
         '
         'CustomDGV_ZuoBianPo
         '
-        Me.CustomDGV_ZuoBianPo.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDGV_ZuoBianPo.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle31.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle31.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -847,6 +846,7 @@ Partial Class GongLuGongCheng
         Me.CustomDGV_ZuoBianPo.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle31
         Me.CustomDGV_ZuoBianPo.ColumnHeadersHeight = 25
         Me.CustomDGV_ZuoBianPo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn21, Me.DataGridViewTextBoxColumn22, Me.DataGridViewTextBoxColumn23, Me.DataGridViewTextBoxColumn24, Me.DataGridViewTextBoxColumn25})
+        Me.CustomDGV_ZuoBianPo.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDGV_ZuoBianPo.ContextMenuStrip = Me.RightClickMenu
         Me.CustomDGV_ZuoBianPo.Dock = System.Windows.Forms.DockStyle.Fill
         Me.CustomDGV_ZuoBianPo.EnableHeadersVisualStyles = False
@@ -911,7 +911,6 @@ Partial Class GongLuGongCheng
         '
         'CustomDGV_YouBianPo
         '
-        Me.CustomDGV_YouBianPo.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDGV_YouBianPo.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle38.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle38.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -923,6 +922,7 @@ Partial Class GongLuGongCheng
         Me.CustomDGV_YouBianPo.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle38
         Me.CustomDGV_YouBianPo.ColumnHeadersHeight = 25
         Me.CustomDGV_YouBianPo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn26, Me.DataGridViewTextBoxColumn27, Me.DataGridViewComboBoxColumn1, Me.DataGridViewTextBoxColumn28, Me.DataGridViewTextBoxColumn29})
+        Me.CustomDGV_YouBianPo.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDGV_YouBianPo.ContextMenuStrip = Me.RightClickMenu
         Me.CustomDGV_YouBianPo.Dock = System.Windows.Forms.DockStyle.Fill
         Me.CustomDGV_YouBianPo.EnableHeadersVisualStyles = False

@@ -69,7 +69,6 @@ Partial Class GongLuGongCheng
         '
         'DGV_DuanLian
         '
-        Me.DGV_DuanLian.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_DuanLian.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle31.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle31.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -82,6 +81,7 @@ Partial Class GongLuGongCheng
         Me.DGV_DuanLian.ColumnHeadersHeight = 25
         Me.DGV_DuanLian.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.DGV_DuanLian.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DGV_DuanLian_XuHao, Me.DGV_DuanLian_LaiZhuangHao, Me.DGV_DuanLian_QuZhuangHao})
+        Me.DGV_DuanLian.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DGV_DuanLian.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle32.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle32.BackColor = System.Drawing.SystemColors.Window
@@ -264,7 +264,6 @@ Partial Class GongLuGongCheng
         '
         'TABZuoBiao_DGV
         '
-        Me.TABZuoBiao_DGV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.TABZuoBiao_DGV.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle34.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle34.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -277,6 +276,7 @@ Partial Class GongLuGongCheng
         Me.TABZuoBiao_DGV.ColumnHeadersHeight = 25
         Me.TABZuoBiao_DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.TABZuoBiao_DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TABZuoBiao_DGV_XuHao, Me.TABZuoBiao_DGV_ZhaungHao, Me.TABZuoBiao_DGV_PianJu, Me.TABZuoBiao_DGV_XieJiaoDu, Me.TABZuoBiao_DGV_X, Me.TABZuoBiao_DGV_Y, Me.TABZuoBiao_DGV_H, Me.TABZuoBiao_DGV_FangWei, Me.TABZuoBiao_DGV_PingJu, Me.TABZuoBiao_DGV_ToFangWeiJiao, Me.TABZuoBiao_DGV_Note})
+        Me.TABZuoBiao_DGV.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.TABZuoBiao_DGV.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle35.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle35.BackColor = System.Drawing.SystemColors.Window
@@ -536,7 +536,6 @@ Partial Class GongLuGongCheng
         '
         'DataGridView1
         '
-        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridView1.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle17.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle17.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -549,6 +548,7 @@ Partial Class GongLuGongCheng
         Me.DataGridView1.ColumnHeadersHeight = 25
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn10})
+        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridView1.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle18.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle18.BackColor = System.Drawing.SystemColors.GradientInactiveCaption
@@ -744,7 +744,6 @@ Partial Class GongLuGongCheng
         '
         'CustomDataGridView_suiDongOutput
         '
-        Me.CustomDataGridView_suiDongOutput.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDataGridView_suiDongOutput.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle38.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle38.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -756,6 +755,7 @@ Partial Class GongLuGongCheng
         Me.CustomDataGridView_suiDongOutput.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle38
         Me.CustomDataGridView_suiDongOutput.ColumnHeadersHeight = 25
         Me.CustomDataGridView_suiDongOutput.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Page_SuiDong_DGV_OutXuHao, Me.Page_SuiDong_DGV_OutX, Me.Page_SuiDong_DGV_OutY, Me.Page_SuiDong_DGV_OutH, Me.Page_SuiDong_DGV_OutChao, Me.Page_SuiDong_DGV_OutQian, Me.Page_SuiDong_DGV_OutZhuangHao, Me.Page_SuiDong_DGV_OutPianJu, Me.Page_SuiDong_DGV_OutDiBuGao})
+        Me.CustomDataGridView_suiDongOutput.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDataGridView_suiDongOutput.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle24.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle24.BackColor = System.Drawing.SystemColors.Window
@@ -835,7 +835,6 @@ Partial Class GongLuGongCheng
         '
         'CustomDataGridView_suiDongInput
         '
-        Me.CustomDataGridView_suiDongInput.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDataGridView_suiDongInput.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle29.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle29.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -847,6 +846,7 @@ Partial Class GongLuGongCheng
         Me.CustomDataGridView_suiDongInput.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle29
         Me.CustomDataGridView_suiDongInput.ColumnHeadersHeight = 25
         Me.CustomDataGridView_suiDongInput.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Page_SuiDong_DGV_XueHao, Me.Page_SuiDong_DGV_QiX, Me.Page_SuiDong_DGV_QiY, Me.Page_SuiDong_DGV_QiFangWei, Me.Page_SuiDong_DGV_QiR, Me.Page_SuiDong_DGV_ZhongR, Me.Page_SuiDong_DGV_XianChang})
+        Me.CustomDataGridView_suiDongInput.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDataGridView_suiDongInput.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle41.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle41.BackColor = System.Drawing.SystemColors.Window

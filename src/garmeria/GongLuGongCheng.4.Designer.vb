@@ -140,7 +140,6 @@ Partial Class GongLuGongCheng
         '
         'CustomDataGridView_ZhuiPo
         '
-        Me.CustomDataGridView_ZhuiPo.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDataGridView_ZhuiPo.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle58.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle58.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -152,6 +151,7 @@ Partial Class GongLuGongCheng
         Me.CustomDataGridView_ZhuiPo.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle58
         Me.CustomDataGridView_ZhuiPo.ColumnHeadersHeight = 25
         Me.CustomDataGridView_ZhuiPo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn12, Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn20, Me.Column3})
+        Me.CustomDataGridView_ZhuiPo.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDataGridView_ZhuiPo.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle59.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle59.BackColor = System.Drawing.SystemColors.Window
@@ -371,7 +371,6 @@ Partial Class GongLuGongCheng
         '
         'DataGridVieW_Page_DanXianYuan
         '
-        Me.DataGridVieW_Page_DanXianYuan.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridVieW_Page_DanXianYuan.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle61.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle61.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -383,6 +382,7 @@ Partial Class GongLuGongCheng
         Me.DataGridVieW_Page_DanXianYuan.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle61
         Me.DataGridVieW_Page_DanXianYuan.ColumnHeadersHeight = 25
         Me.DataGridVieW_Page_DanXianYuan.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn16, Me.DataGridViewTextBoxColumn17, Me.DataGridViewTextBoxColumn18, Me.DataGridViewTextBoxColumn19, Me.Column1, Me.Column2, Me.Colum3})
+        Me.DataGridVieW_Page_DanXianYuan.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridVieW_Page_DanXianYuan.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle62.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle62.BackColor = System.Drawing.SystemColors.Window
@@ -921,7 +921,6 @@ Partial Class GongLuGongCheng
         '
         'CustomDataGridView_DaDiToSiGong
         '
-        Me.CustomDataGridView_DaDiToSiGong.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDataGridView_DaDiToSiGong.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle53.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle53.BackColor = System.Drawing.SystemColors.InactiveCaptionText
@@ -933,6 +932,7 @@ Partial Class GongLuGongCheng
         Me.CustomDataGridView_DaDiToSiGong.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle53
         Me.CustomDataGridView_DaDiToSiGong.ColumnHeadersHeight = 25
         Me.CustomDataGridView_DaDiToSiGong.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn8, Me.CustomDataGridView_DaDiToSiGong_zuanX, Me.CustomDataGridView_DaDiToSiGong_zuanY, Me.CustomDataGridView_DaDiToSiGong_JieGuoX, Me.CustomDataGridView_DaDiToSiGong_JieGuoY})
+        Me.CustomDataGridView_DaDiToSiGong.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.CustomDataGridView_DaDiToSiGong.ContextMenuStrip = Me.RightClickMenu
         DataGridViewCellStyle54.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle54.BackColor = System.Drawing.SystemColors.Window
