@@ -28,7 +28,7 @@ Public Class NumInput
 
     '关闭后焦点回到原文本框会再次打开本窗体，故把 CurrentObject 的焦点移到下一个控件
     Private Sub NumInput_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If CurrentObject IsNot Nothing Then CurrentObject.SelectNextControl(CurrentObject.ActiveControl, True, True, True, True)
+        If CurrentObject IsNot Nothing Then CurrentObject.ActiveControl = CurrentObject.GetNextControl(CurrentObject.ActiveControl, True)
     End Sub
 End Class
 End Namespace

@@ -1,0 +1,73 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helpers: answer the dialogs that a handler opens while it runs, read a message box's text,
+''' and run the total-station stand-in.
+''' </summary>
+Public Module Ui
+    Public ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
+
+    ''' <summary>Runs body; meanwhile a timer hands each form that becomes visible to answer.</summary>
+    Public Sub WithDialogs(ByVal answer As Action(Of Form), ByVal body As Action)
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Visible AndAlso seen.Add(f) Then answer(f)
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            body()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The text of a message box form, or Nothing for any other form.</summary>
+    Public Function MessageText(ByVal f As Form) As String
+        Dim field = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return If(field Is Nothing, Nothing, CStr(field.GetValue(f)))
+    End Function
+
+    ''' <summary>Closes every message box that shows while body runs and returns their texts.</summary>
+    Public Function Messages(ByVal body As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        WithDialogs(Sub(f)
+                        If MessageText(f) IsNot Nothing Then texts.Add(MessageText(f)) : f.Close()
+                    End Sub, body)
+        Return texts
+    End Function
+
+    ''' <summary>Waits, pumping messages, until done holds or the time runs out.</summary>
+    Public Function WaitFor(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        While Not done() AndAlso DateTime.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return done()
+    End Function
+
+    ''' <summary>A private field or WithEvents member of obj, read by name.</summary>
+    Public Function Member(ByVal obj As Object, ByVal name As String) As Object
+        Const flags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        Dim p = obj.GetType().GetProperty(name, flags)
+        Return If(p IsNot Nothing, p.GetValue(obj), obj.GetType().GetField(name, flags).GetValue(obj))
+    End Function
+
+    ''' <summary>Starts stubs/totalstation on port and waits for its link to appear.</summary>
+    Public Function StartStation(ByVal brand As String, ByVal x As String, ByVal y As String, ByVal h As String, ByVal port As String) As Process
+        Dim p = Process.Start(New ProcessStartInfo("sh", $"{Root}/stubs/totalstation {brand} {x} {y} {h} {port}") With {.UseShellExecute = False})
+        Assert.True(WaitFor(Function() File.Exists(port), 5), "the stand-in's port " & port)
+        Return p
+    End Function
+
+    Public Sub StopStation(ByVal p As Process)
+        If Not p.HasExited Then p.Kill()
+        p.WaitForExit()
+    End Sub
+End Module
