@@ -70,4 +70,46 @@ Public Module Ui
         If Not p.HasExited Then p.Kill()
         p.WaitForExit()
     End Sub
+
+    Public Iterator Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each d In AllControls(c)
+                Yield d
+            Next
+        Next
+    End Function
+
+    ''' <summary>Types name into an open or save file dialog's form and presses its OK button.</summary>
+    Public Function ChooseFile(ByVal f As Form, ByVal name As String) As Boolean
+        If f.GetType().DeclaringType IsNot GetType(CommonDialog) Then Return False
+        AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+        CType(f.AcceptButton, Button).PerformClick()
+        Return True
+    End Function
+
+    ''' <summary>Runs body, answering each file dialog with name and closing each message box.</summary>
+    Public Function WithFile(ByVal name As String, ByVal body As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        WithDialogs(Sub(f)
+                        If ChooseFile(f, name) Then Return
+                        If MessageText(f) IsNot Nothing Then texts.Add(MessageText(f)) : f.Close()
+                    End Sub, body)
+        Return texts
+    End Function
+
+    Public Function DataFile(ByVal name As String) As String
+        Return Path.Combine(Root, "tests", "data", name)
+    End Function
+
+    ''' <summary>Chooses brand (ComSet index) and port in the form's 联接全站仪 dialog and presses OK.</summary>
+    Public Sub Connect(ByVal openMenu As MenuItem, ByVal brand As Integer, ByVal port As String)
+        WithDialogs(Sub(f)
+                        Dim dlg = TryCast(f, 公路计算程序.ComSet)
+                        If dlg Is Nothing Then Return
+                        dlg.CmbTotalstation.SelectedIndex = brand
+                        dlg.CmbCOM.SelectedItem = port
+                        dlg.BtmOK.PerformClick()
+                    End Sub, Sub() openMenu.PerformClick())
+    End Sub
 End Module

@@ -96,7 +96,19 @@ Public Class TotalStationPort
 
         ' The port is opened only when it is closed, so calling this twice does not throw for an
         ' already-open port.
+        Dim Opening As Boolean = Not Me.IsOpen
         If Not (Me.IsOpen) Then Me.Open()
+        ' Mono never raises DataReceived: there a worker runs the handler whenever data arrives.
+        If Opening AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then Threading.ThreadPool.QueueUserWorkItem(AddressOf PollPort)
+    End Sub
+
+    Private Sub PollPort(ByVal State As Object)
+        Try
+            While Me.IsOpen
+                If Me.BytesToRead > 0 Then TotalStationPort_DataReceived(Me, Nothing) Else Threading.Thread.Sleep(50)
+            End While
+        Catch ex As Exception
+        End Try
     End Sub
 
     Public Sub CloseTotalStation()
