@@ -11,7 +11,7 @@ Public Module Ui
 
     ''' <summary>Runs body; meanwhile a timer hands each form that becomes visible to answer.</summary>
     Public Sub WithDialogs(ByVal answer As Action(Of Form), ByVal body As Action)
-        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)().Where(Function(f) MessageText(f) Is Nothing))
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.Cast(Of Form)().ToList()
@@ -66,8 +66,9 @@ Public Module Ui
         Return p
     End Function
 
+    ''' <summary>Stops the instrument with SIGTERM, so that socat removes its port link.</summary>
     Public Sub StopStation(ByVal p As Process)
-        If Not p.HasExited Then p.Kill()
+        If Not p.HasExited Then Process.Start("kill", p.Id.ToString()).WaitForExit()
         p.WaitForExit()
     End Sub
 
