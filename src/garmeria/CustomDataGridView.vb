@@ -50,7 +50,7 @@ Partial Public Class CustomDataGridView
     End Sub
 
     Private Sub CustomDataGridView_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles Me.RowsAdded
-        Me.Item(0, Me.Rows.Count - 1).Value = Me.Rows.Count
+        Me.Item(0, e.RowIndex).Value = e.RowIndex + 1
     End Sub
 #End Region
 

@@ -157,7 +157,7 @@ Partial Public Class GongLuGongCheng
     ''' An empty Name means the route has no file yet, so a Save dialog is offered. A named route is
     ''' saved to its own file with no dialog.
     ''' </summary>
-    Protected Sub closing()
+    Protected Sub closing() Handles MyBase.Closing
         If CurrentWay.Name = "" Then
             Dim State As Integer = MsgBox("你还没有保存当前线路！" & vbCrLf & "要保存：确定" & vbCrLf & "不保存：取消", MsgBoxStyle.Information Or MsgBoxStyle.OkCancel)
             If State = Windows.Forms.DialogResult.OK Then

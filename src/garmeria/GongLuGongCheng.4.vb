@@ -60,7 +60,7 @@ Partial Public Class GongLuGongCheng
         ' Numbers a grid's rows. When a row is added, its first cell gets the grid's row count, so
         ' the rows read 1, 2, 3 and so on. Example: when a grid holding two rows gains a third,
         ' that third row shows 3.
-        sender.Item(0, sender.Rows.Count - 1).Value = sender.Rows.Count
+        sender.Item(0, e.RowIndex).Value = e.RowIndex + 1
     End Sub
     ''' <summary>
     ''' Each reader below handles NeedCuSiHuanWay on its own. An Exit Sub in one reader stops only

@@ -54,7 +54,7 @@ Partial Public Class GongLuGongCheng
                 ' Each enabled mode replaces LiChengPt, so when more than one flag is set the last
                 ' call wins.
                 If CurrentWay.PinMianJiSuan Then LiChengPt = CurrentWay.GetWayCoordinates(LiChengPt, Math.PI / 2, True)
-                If CurrentWay.PinMianAndCenter Then LiChengPt = CurrentWay.GetWayCoordinates(LiChengPt, Math.PI / 2, 1.0E-8)
+                If CurrentWay.PinMianAndCenter Then LiChengPt = CurrentWay.GetWayCoordinates(LiChengPt, Math.PI / 2) : LiChengPt.PianJuH = LiChengPt.H
                 If CurrentWay.PinMian3D Then LiChengPt = CurrentWay.GetWayCoordinates(LiChengPt, Math.PI / 2, PianJu)
 
                 DataGridView1.Rows.Add()
@@ -103,7 +103,7 @@ Partial Public Class GongLuGongCheng
                 LiChengPt.PianJu = PianJu
 
                 If CurrentWay.PinMianJiSuan Then LiChengPt = CurrentWay.GetWayCoordinates(LiChengPt, Math.PI / 2, True)
-                If CurrentWay.PinMianAndCenter Then LiChengPt = CurrentWay.GetWayCoordinates(LiChengPt, Math.PI / 2)
+                If CurrentWay.PinMianAndCenter Then LiChengPt = CurrentWay.GetWayCoordinates(LiChengPt, Math.PI / 2) : LiChengPt.PianJuH = LiChengPt.H
                 If CurrentWay.PinMian3D Then LiChengPt = CurrentWay.GetWayCoordinates(LiChengPt, Math.PI / 2, PianJu)
 
                 DataGridView1.Rows.Add()

@@ -249,11 +249,11 @@ Public Class HighWay : Inherits WayJiSuanZuHe
         Dim chaogao1, chaogao2 As ChaoGaoYuanSu
         If chaogaoLine.Count < 1 Then
             RaiseEvent NoJiaoDian("当前超高断面数不够，将按全路面一个坡度计算")
-            GetGaoCha = CDbl(GetGaoCha = 0)
+            GetGaoCha = 0
         Else
             If LiCheng < chaogaoLine.QiShiLiCheng Or LiCheng > chaogaoLine.ZhongDianLiCheng Then
                 RaiseEvent LichengOut("里程超出范围")
-                GetGaoCha = CDbl(GetGaoCha = 0)
+                GetGaoCha = 0
             Else
                 If chaogaoLine.Count = 1 Then
                     chaogao1 = chaogaoLine.Item(jianrennding)
@@ -346,7 +346,7 @@ Public Class HighWay : Inherits WayJiSuanZuHe
             Case FangFa.XianYuan
                 LiChengDian.PianJuH = SouDongChaoGao(LiChengDian.Licheng, PianJu) + LiChengDian.H
             Case FangFa.JiaoDian
-                If PingJiaoDian.CaoGaoJiSuanFangSi = JiSuanFangSi.SouDong Then
+                If CaoGaoJiSuanFangSi = JiSuanFangSi.SouDong Then
                     LiChengDian.PianJuH = SouDongChaoGao(LiChengDian.Licheng, PianJu) + LiChengDian.H
                 Else
                     LiChengDian = PingJiaoDian.GetGaoCaFromZhongXian(LiChengDian)
@@ -717,8 +717,8 @@ Public Class HighWay : Inherits WayJiSuanZuHe
             SaveText.WriteLine(PinMianJiSuan)
             SaveText.WriteLine(PinMianAndCenter)
             SaveText.WriteLine(PinMian3D)
-            ' This position always holds True.
-            SaveText.WriteLine(True)
+            ' 挖填边线控制: none of the three modes above.
+            SaveText.WriteLine(Not (PinMianJiSuan Or PinMianAndCenter Or PinMian3D))
             If CaoGaoJiSuanFangSi = JiSuanFangSi.ZhiDong Then SaveText.WriteLine(True) Else SaveText.WriteLine(False)
             If CaoGaoJiSuanFangSi = JiSuanFangSi.SouDong Then SaveText.WriteLine(True) Else SaveText.WriteLine(False)
             If ChaoGaoGuoDu = ChaoGaoFangSi.XianXingChaoGao Then SaveText.WriteLine(True) Else SaveText.WriteLine(False)
@@ -872,7 +872,7 @@ Public Class HighWay : Inherits WayJiSuanZuHe
             SaveText.WriteLine(PinMianJiSuan)
             SaveText.WriteLine(PinMianAndCenter)
             SaveText.WriteLine(PinMian3D)
-            SaveText.WriteLine(True)
+            SaveText.WriteLine(Not (PinMianJiSuan Or PinMianAndCenter Or PinMian3D))
             If CaoGaoJiSuanFangSi = JiSuanFangSi.ZhiDong Then SaveText.WriteLine(True) Else SaveText.WriteLine(False)
             If CaoGaoJiSuanFangSi = JiSuanFangSi.SouDong Then SaveText.WriteLine(True) Else SaveText.WriteLine(False)
             If ChaoGaoGuoDu = ChaoGaoFangSi.XianXingChaoGao Then SaveText.WriteLine(True) Else SaveText.WriteLine(False)

@@ -183,7 +183,7 @@ Module MainFunctionAndSub
         If zf = -1 Then
             RadValue = -1 * RadValue + 2 * Pi
         End If
-        leval = RadValue * 180 / Pi
+        leval = Math.Round(RadValue * 648000 / Pi, 2) / 3600
 
         dval = Fix(leval) ' 取出度整数部分
         leval = (leval - dval) * 60

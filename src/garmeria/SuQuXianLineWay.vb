@@ -124,10 +124,10 @@ Public Class SuQuXianLineWay
         ' At least two intersection points are needed to define a grade.
         If Mcol.Count < 2 Then
             RaiseEvent NoJiaoDian("线路中还无竖曲线交点")
-            GetGaoCheng = GetGaoCheng = 0
+            GetGaoCheng = 0
         ElseIf LiCheng < Me.SuQiDianLiCheng Or LiCheng > Me.SuZhongDianLiCheng Then
             RaiseEvent LichengOut("所求里程" & LiCheng & "超出当前竖曲线范围")
-            GetGaoCheng = GetGaoCheng = 0
+            GetGaoCheng = 0
         Else
             mvarsucurvepart1 = New SuQuXian
             mvarsucurvepart = New SuQuXian
@@ -205,7 +205,7 @@ Public Class SuQuXianLineWay
                     GetGaoCheng = qdgc + mvarIrgch * (LiCheng - mvarLlst)
                     GetGaoCheng = GetGaoCheng
                 Else
-                    GetGaoCheng = GetGaoCheng = 0
+                    GetGaoCheng = 0
                 End If
             End If
         End If
