@@ -113,4 +113,10 @@ Public Module Ui
                         dlg.BtmOK.PerformClick()
                     End Sub, Sub() openMenu.PerformClick())
     End Sub
+
+    ''' <summary>Runs body and fails with their texts if it shows any message box.</summary>
+    Public Sub NoMessages(ByVal body As Action)
+        Dim texts = Messages(body)
+        Assert.True(texts.Count = 0, "messages: " & String.Join(" | ", texts))
+    End Sub
 End Module
