@@ -5,14 +5,28 @@ Public Class GarmeriaTests
     ''' <summary>The window with a straight route due north from (1000, 1000) at station 0 to
     ''' (2000, 1000) at 1000, rising from 100 to 110, entered in the grids.</summary>
     Friend Shared Function WindowWithRoute() As GongLuGongCheng
+        NewMachine()
         Dim w As New GongLuGongCheng
         w.Show()
+        EnterRoute(w)
+        Return w
+    End Function
+
+    Friend Shared Sub EnterRoute(ByVal w As GongLuGongCheng)
         w.DGV_PingJiaoDian.Rows.Add(1, "JD0", 0, 1000, 1000, 0, 0, 0, 0, 0)
         w.DGV_PingJiaoDian.Rows.Add(2, "JD1", 1000, 2000, 1000, 0, 0, 0, 0, 0)
         w.DGV_SuQuXian.Rows.Add(1, 0, 100, 0)
         w.DGV_SuQuXian.Rows.Add(2, 1000, 110, 0)
-        Return w
-    End Function
+    End Sub
+
+    Friend Shared Sub NewMachine()
+        File.Delete(Path.Combine(Environment.GetEnvironmentVariable("GARMERIA_SYSTEM_DIR"), "khlyc.dll"))
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("0001100101110011", False)
+    End Sub
+
+    Friend Shared Sub RightClick(ByVal w As GongLuGongCheng, ByVal grid As DataGridView)
+        GetType(ContextMenuStrip).GetMethod("SetSourceControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.RightClickMenu, {grid})
+    End Sub
 
     Friend Shared Sub CloseWindow(ByVal w As GongLuGongCheng)
         Messages(Sub() w.Close())
@@ -38,6 +52,108 @@ Public Class GarmeriaTests
         NoMessages(Sub() w.TabZuoBiaoToolBut_ZBtoZH.PerformClick())
         Assert.Equal(250.0, Cell(w.TABZuoBiao_DGV, 1, 0), 3)
         Assert.Equal(-3.0, Cell(w.TABZuoBiao_DGV, 2, 0), 3)
+        CloseWindow(w)
+    End Sub
+
+    <Fact>
+    Public Sub SavedRouteReopensWithItsPointsAndMode()
+        Dim file = Path.Combine(Path.GetTempPath(), "garmeria-route.Dat")
+        Dim w = WindowWithRoute()
+        NoMessages(Sub() w.RdbPinMianZhongXin.PerformClick())
+        Assert.Empty(WithFile(file, Sub() w.ToolSaveAsCurrentWay.PerformClick()))
+        NoMessages(Sub() w.ToolNewWay.PerformClick())
+        Assert.Equal(1, w.DGV_PingJiaoDian.Rows.Count)
+        WithFile(file, Sub() w.ToolOpenOldWay.PerformClick())
+        Assert.True(w.RdbPinMianZhongXin.Checked)
+        Assert.False(w.RdbLuXianWaTian.Checked)
+        Assert.Equal(3, w.DGV_PingJiaoDian.Rows.Count)
+        Assert.Equal(2000.0, Cell(w.DGV_PingJiaoDian, 3, 1), 6)
+        w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
+        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        Assert.Equal(1100.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
+        Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
+        CloseWindow(w)
+    End Sub
+
+    <Fact>
+    Public Sub BatchRunsAscendingAndDescendingAtTheOffset()
+        Dim w = WindowWithRoute()
+        For Each range In {("100", "140"), ("140", "100")}
+            w.ToolStripTbx_StartZhuangHao.Text = range.Item1
+            w.ToolStripTbx_EndZhuangHao.Text = range.Item2
+            w.ToolStripTbx_PianJu.Text = "-4"
+            w.ToolStripTbx_JianJu.Text = "20"
+            NoMessages(Sub() w.ToolStripButton_PianLianStart.PerformClick())
+            Assert.Equal(4, w.DataGridView1.Rows.Count)
+            Dim first = If(range.Item1 = "100", 0, 2)
+            Assert.Equal(1100.0, Cell(w.DataGridView1, 3, first), 4)
+            Assert.Equal(996.0, Cell(w.DataGridView1, 4, first), 4)
+            Assert.Equal(101.0, Cell(w.DataGridView1, 5, first), 4)
+            Assert.Equal(1140.0, Cell(w.DataGridView1, 3, 2 - first), 4)
+        Next
+        CloseWindow(w)
+    End Sub
+
+    <Fact>
+    Public Sub ManualSuperelevationIsUsedIn3DModeOnANewRoute()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        NoMessages(Sub() w.Rdb3D.PerformClick())
+        NoMessages(Sub() w.RdnSouDongBianPo.PerformClick())
+        NoMessages(Sub() w.ToolNewWay.PerformClick())
+        EnterRoute(w)
+        w.DGV_ZuoChaoGao.Rows.Add(1, 0, 7.5, 2)
+        w.DGV_ZuoChaoGao.Rows.Add(2, 500, 7.5, 2)
+        w.DGV_ZuoChaoGao.Rows.Add(3, 1000, 7.5, 2)
+        w.DGV_YouChaoGao.Rows.Add(1, 0, 7.5, -3)
+        w.DGV_YouChaoGao.Rows.Add(2, 500, 7.5, -3)
+        w.DGV_YouChaoGao.Rows.Add(3, 1000, 7.5, -3)
+        w.YaoSuLuJianKuan.Text = "0.75"
+        w.TxtLuJianPo.Text = "4"
+        w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
+        w.TABZuoBiao_DGV.Rows.Add(2, 100, -5, 90)
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
+        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        Assert.Equal(101 - 0.15, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
+        Assert.Equal(101 + 0.1, Cell(w.TABZuoBiao_DGV, 6, 1), 4)
+        CloseWindow(w)
+    End Sub
+
+    <Fact>
+    Public Sub GridContextMenuNumbersAddsDeletesCopiesAndPastes()
+        Dim w = WindowWithRoute()
+        Dim grid = w.DGV_PingJiaoDian
+        RightClick(w, grid)
+        w.RightClickMenu_AddRow.PerformClick()
+        Assert.Equal(4, grid.Rows.Count)
+        Assert.Equal({1, 2, 3}, Enumerable.Range(0, 3).Select(Function(i) CInt(grid(0, i).Value)))
+        grid.CurrentCell = grid(3, 1)
+        w.RightClickMenu_CopyCell.PerformClick()
+        grid.CurrentCell = grid(3, 2)
+        w.RightClickMenu_PasteCell.PerformClick()
+        Assert.Equal(2000.0, Cell(grid, 3, 2), 6)
+        w.RightClickMenu_DelLastRow.PerformClick()
+        Assert.Equal(3, grid.Rows.Count)
+        w.RightClickMenu_Clar.PerformClick()
+        Assert.Equal(1, grid.Rows.Count)
+        CloseWindow(w)
+    End Sub
+
+    <Fact>
+    Public Sub GridExportsToExcel()
+        Dim w = WindowWithRoute()
+        File.Delete(Microsoft.Office.Interop.Excel.Worksheet.FileName)
+        RightClick(w, w.DGV_SuQuXian)
+        Dim texts = Messages(Sub() w.RightClickMenu_DataOutToExcel.PerformClick())
+        Assert.Equal({"输出完成，请在EXCEL中检查输出内容"}, texts)
+        Dim lines = File.ReadAllLines(Microsoft.Office.Interop.Excel.Worksheet.FileName)
+        Assert.Equal(3, lines.Length)
+        Assert.StartsWith("序号,", lines(0))
+        Assert.Equal("2,1000,110", lines(2))
         CloseWindow(w)
     End Sub
 End Class
