@@ -156,4 +156,55 @@ Public Class GarmeriaTests
         Assert.Equal("2,1000,110", lines(2))
         CloseWindow(w)
     End Sub
+
+    Private Shared Function UsesCounted() As Integer
+        Return CInt(File.ReadAllLines(Path.Combine(Environment.GetEnvironmentVariable("GARMERIA_SYSTEM_DIR"), "khlyc.dll"))(0))
+    End Function
+
+    <Fact>
+    Public Sub StartCountsAUse()
+        NewMachine()
+        Dim first As New GongLuGongCheng
+        Dim count = UsesCounted()
+        Dim second As New GongLuGongCheng
+        Assert.Equal(count + 1, UsesCounted())
+        Assert.False(second.AppNeedReg)
+        first.Dispose()
+        second.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub UsedUpTrialAsksForRegistrationAndAWrongCodeChangesNothing()
+        NewMachine()
+        Try
+            Dim checks = 0
+            While New CheckZuCe().CheckMe() AndAlso checks < 60
+                checks += 1
+            End While
+            Assert.InRange(checks, 45, 50)
+            Dim w = New GongLuGongCheng
+            w.Show()
+            Assert.True(w.AppNeedReg)
+            EnterRoute(w)
+            Dim count = UsesCounted()
+            Dim serial As String = Nothing
+            Dim texts As New List(Of String)
+            WithDialogs(Sub(f)
+                            If MessageText(f) IsNot Nothing Then texts.Add(MessageText(f)) : f.Close() : Return
+                            Dim about = TryCast(f, AboutMe)
+                            If about Is Nothing Then Return
+                            serial = String.Join(" ", about.TextBoxXuliehao1.Text, about.TextBoxXuliehao2.Text, about.TextBoxXuliehao3.Text, about.TextBoxXuliehao4.Text)
+                            about.TextBoxZuCeHao1.Text = "0000" : about.TextBoxZuCeHao2.Text = "0000" : about.TextBoxZuCeHao3.Text = "0000" : about.TextBoxZuCeHao4.Text = "0000"
+                            about.ButtonAboutMeOk.PerformClick()
+                        End Sub, Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+            Assert.Equal("你需要注册后才能继续使用本软件", texts.First())
+            Assert.Matches("^[0-9A-F]{4} [0-9A-F]{4} [0-9A-F]{4} [0-9A-F]{4}$", serial)
+            Assert.True(w.AppNeedReg)
+            Assert.Equal(count, UsesCounted())
+            Assert.False(New CheckZuCe().CheckMe())
+            Messages(Sub() w.Close())
+        Finally
+            NewMachine()
+        End Try
+    End Sub
 End Class
