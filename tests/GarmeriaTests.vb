@@ -60,7 +60,7 @@ Public Class GarmeriaTests
         Dim file = Path.Combine(Path.GetTempPath(), "garmeria-route.Dat")
         Dim w = WindowWithRoute()
         NoMessages(Sub() w.RdbPinMianZhongXin.PerformClick())
-        Assert.Empty(WithFile(file, Sub() w.ToolSaveAsCurrentWay.PerformClick()))
+        Assert.Equal(New String() {}, WithFile(file, Sub() w.ToolSaveAsCurrentWay.PerformClick()))
         NoMessages(Sub() w.ToolNewWay.PerformClick())
         Assert.Equal(1, w.DGV_PingJiaoDian.Rows.Count)
         WithFile(file, Sub() w.ToolOpenOldWay.PerformClick())
@@ -206,5 +206,29 @@ Public Class GarmeriaTests
         Finally
             NewMachine()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportsTheTablesAndReportsAFaultyFile()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        Assert.Equal({"当前文件中数据已读出"}, WithFile(DataFile("g-jd.csv"), Sub() w.ToolPingJiaoDian.PerformClick()))
+        Assert.Equal({"当前文件中数据已读出"}, WithFile(DataFile("g-su.csv"), Sub() w.ToolSuJiaoDian.PerformClick()))
+        Assert.Equal({"当前文件中数据已读出"}, WithFile(DataFile("g-cg.csv"), Sub() w.ToolChaoGao.PerformClick()))
+        Assert.Equal(3, w.DGV_PingJiaoDian.Rows.Count)
+        Assert.Equal(4, w.DGV_YouChaoGao.Rows.Count)
+        NoMessages(Sub() w.Rdb3D.PerformClick())
+        NoMessages(Sub() w.RdnSouDongBianPo.PerformClick())
+        w.YaoSuLuJianKuan.Text = "0.75"
+        w.TxtLuJianPo.Text = "4"
+        w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
+        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
+        Assert.Equal(101 - 0.15, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
+        Assert.Equal({"文件中第1行格式有错"}, WithFile(DataFile("bad.csv"), Sub() w.ToolSuJiaoDian.PerformClick()))
+        CloseWindow(w)
     End Sub
 End Class
