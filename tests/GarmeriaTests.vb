@@ -231,4 +231,30 @@ Public Class GarmeriaTests
         Assert.Equal({"文件中第1行格式有错"}, WithFile(DataFile("bad.csv"), Sub() w.ToolSuJiaoDian.PerformClick()))
         CloseWindow(w)
     End Sub
+
+    <Fact>
+    Public Sub RectangularToPolarAndBack()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        NoMessages(Sub() w.CalZiJiaoToJiZuoBiao.PerformClick())
+        w.TxtAX.Text = "1000" : w.TxtAY.Text = "1000"
+        w.TxtFanngDu.Text = "30" : w.TxtFanngfen.Text = "0" : w.TxtFanngMiao.Text = "0" : w.txtPingJu.Text = "100"
+        NoMessages(Sub() w.BtnZuoBianRec.PerformClick())
+        Assert.Equal(1086.6025, CDbl(w.txtQianDianX.Text), 4)
+        Assert.Equal(1050.0, CDbl(w.TxtQianDianY.Text), 4)
+        w.txtQianDianX.Text = "1000" : w.TxtQianDianY.Text = "1100"
+        NoMessages(Sub() w.BtnZuoBianPol.PerformClick())
+        Assert.Equal(100.0, CDbl(w.txtPingJu.Text), 6)
+        Assert.Equal({"90", "0", "0"}, {w.TxtFanngDu.Text, w.TxtFanngfen.Text, w.TxtFanngMiao.Text})
+        CloseWindow(w)
+    End Sub
+
+    <Fact>
+    Public Sub AngleJustUnderAWholeMinuteIsShownCarried()
+        Dim a = MainFunctionAndSub.RadToDuFenMiao((30 - 0.004 / 3600) * Math.PI / 180)
+        Assert.Equal((30L, 0L, 0.0), (a.du, a.mm, a.ss))
+        a = MainFunctionAndSub.RadToDuFenMiao((45 + 30 / 60 + 15.5 / 3600) * Math.PI / 180)
+        Assert.Equal((45L, 30L, 15.5), (a.du, a.mm, a.ss))
+    End Sub
 End Class
