@@ -257,4 +257,41 @@ Public Class GarmeriaTests
         a = MainFunctionAndSub.RadToDuFenMiao((45 + 30 / 60 + 15.5 / 3600) * Math.PI / 180)
         Assert.Equal((45L, 30L, 15.5), (a.du, a.mm, a.ss))
     End Sub
+
+    <Fact>
+    Public Sub ControlPointsAreReadAndAdded()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        Assert.Equal({"当前文件中数据已读出"}, WithFile(DataFile("g-kz.csv"), Sub() w.ToolStripTextBox_ReadPoint.PerformClick()))
+        Assert.Equal({"K1", "K2"}, w.ToolStripComboBoxKongZhiDian.Items.Cast(Of String)())
+        Assert.Equal("1000", w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text)
+        w.ToolStripComboBoxKongZhiDian.SelectedIndex = 1
+        Assert.Equal("1010", w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text)
+        w.ToolStripComboBoxKongZhiDian.Text = "K3"
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1300"
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "990"
+        Assert.Equal({"当前测站点已加入为控制点"}, Messages(Sub() w.ToolStripTextBox_JiaRu.PerformClick()))
+        Assert.Equal(3, w.ToolStripComboBoxKongZhiDian.Items.Count)
+        CloseWindow(w)
+    End Sub
+
+    <Fact>
+    Public Sub ConeSlopeGivesTheMeasuredPointsHeightOffTheSlope()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        w.ToolStripTBX_ZhuiPo_YuanXingX.Text = "1000" : w.ToolStripTBX_ZhuiPo_YuanXingY.Text = "1000" : w.ToolStripTBX_ZhuiPo_YuanXingH.Text = "100"
+        w.ToolStripTBX_ZhuiPo_ab.Text = "1" : w.ToolStripTBX_ZhuiPo_am.Text = "1"
+        w.ToolStripTBX_ZhuiPo_aDu.Text = "0" : w.ToolStripTBX_ZhuiPo_aFen.Text = "0" : w.ToolStripTBX_ZhuiPo_aMiao.Text = "0"
+        w.CustomDataGridView_ZhuiPo.Rows.Add(1, 1003, 1004, 96)
+        w.CustomDataGridView_ZhuiPo.Rows.Add(2, 1006, 1008, 88)
+        NoMessages(Sub() w.ToolStripTBX_ZhuiPo_Cal.PerformClick())
+        Assert.Equal(1.0, Cell(w.CustomDataGridView_ZhuiPo, 4, 0), 3)
+        Assert.Equal("/", w.CustomDataGridView_ZhuiPo(5, 0).Value)
+        Assert.Equal("/", w.CustomDataGridView_ZhuiPo(4, 1).Value)
+        Assert.Equal(-2.0, Cell(w.CustomDataGridView_ZhuiPo, 5, 1), 3)
+        Assert.Equal("向中移：1", w.CustomDataGridView_ZhuiPo(6, 0).Value)
+        CloseWindow(w)
+    End Sub
 End Class
