@@ -294,4 +294,27 @@ Public Class GarmeriaTests
         Assert.Equal("向中移：1", w.CustomDataGridView_ZhuiPo(6, 0).Value)
         CloseWindow(w)
     End Sub
+
+    <Fact>
+    Public Sub SurveyToSiteCoordinatesAndBack()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        WithFile(DataFile("g-dd.csv"), Sub() w.ToolStripCBXdaditosigong_ReadData.PerformClick())
+        Assert.Equal(3, w.CustomDataGridView_DaDiToSiGong.Rows.Count)
+        w.ToolStripdaditosigong_QiDianX.Text = "1000" : w.ToolStripdaditosigong_QiDianY.Text = "1000"
+        w.ToolStripCBXdaditosigong_dianOrAngle.SelectedIndex = 1
+        w.ToolStripdaditosigong_FangWuiDu.Text = "90" : w.ToolStripdaditosigong_FangWuiFen.Text = "0" : w.ToolStripdaditosigong_FangWuiMiao.Text = "0"
+        NoMessages(Sub() w.ToolStripCBXdaditosigong_Cal.PerformClick())
+        Assert.Equal(10.0, Cell(w.CustomDataGridView_DaDiToSiGong, 3, 0), 4)
+        Assert.Equal(0.0, Cell(w.CustomDataGridView_DaDiToSiGong, 4, 0), 4)
+        Assert.Equal(5.0, Math.Abs(Cell(w.CustomDataGridView_DaDiToSiGong, 4, 1)), 4)
+        w.ToolStripButton_dadiOrSiGong.PerformClick()
+        w.CustomDataGridView_DaDiToSiGong(1, 0).Value = 10
+        w.CustomDataGridView_DaDiToSiGong(2, 0).Value = 0
+        NoMessages(Sub() w.ToolStripCBXdaditosigong_Cal.PerformClick())
+        Assert.Equal(1000.0, Cell(w.CustomDataGridView_DaDiToSiGong, 3, 0), 4)
+        Assert.Equal(1010.0, Cell(w.CustomDataGridView_DaDiToSiGong, 4, 0), 4)
+        CloseWindow(w)
+    End Sub
 End Class
