@@ -317,4 +317,31 @@ Public Class GarmeriaTests
         Assert.Equal(1010.0, Cell(w.CustomDataGridView_DaDiToSiGong, 4, 0), 4)
         CloseWindow(w)
     End Sub
+
+    <Fact>
+    Public Sub OneElementForwardAndReverse()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        w.ToolStrip_Page_DanDianYuan_QidianR.Text = "1E+30" : w.ToolStrip_Page_DanDianYuan_ZhongDianR.Text = "1E+30"
+        w.ToolStrip_Page_DanDianYuan_QidianChang.Text = "100"
+        w.ToolStrip_Page_DanDianYuan_QidianX.Text = "1000" : w.ToolStrip_Page_DanDianYuan_QidianY.Text = "1000"
+        w.ToolStrip_Page_DanDianYuan_QidianDu.Text = "0"
+        WithFile(DataFile("g-dxy.csv"), Sub() w.ToolStrip_Page_DanDianYuan_ReadData.PerformClick())
+        For Each row As DataGridViewRow In w.DataGridVieW_Page_DanXianYuan.Rows
+            If Not row.IsNewRow Then row.Cells(3).Value = 90
+        Next
+        NoMessages(Sub() w.ToolStrip_Page_DanDianYuan_Cal.PerformClick())
+        Assert.Equal(1050.0, Cell(w.DataGridVieW_Page_DanXianYuan, 4, 0), 4)
+        Assert.Equal(1002.0, Cell(w.DataGridVieW_Page_DanXianYuan, 5, 0), 4)
+        Assert.Equal(997.0, Cell(w.DataGridVieW_Page_DanXianYuan, 5, 1), 4)
+        w.ToolStrip_Page_DanDianYuan_QieHuan.PerformClick()
+        w.DataGridVieW_Page_DanXianYuan.Rows.RemoveAt(1)
+        w.DataGridVieW_Page_DanXianYuan(1, 0).Value = 1030
+        w.DataGridVieW_Page_DanXianYuan(2, 0).Value = 995
+        NoMessages(Sub() w.ToolStrip_Page_DanDianYuan_Cal.PerformClick())
+        Assert.Equal(30.0, Cell(w.DataGridVieW_Page_DanXianYuan, 4, 0), 3)
+        Assert.Equal(-5.0, Cell(w.DataGridVieW_Page_DanXianYuan, 5, 0), 3)
+        CloseWindow(w)
+    End Sub
 End Class
