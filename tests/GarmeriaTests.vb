@@ -344,4 +344,28 @@ Public Class GarmeriaTests
         Assert.Equal(-5.0, Cell(w.DataGridVieW_Page_DanXianYuan, 5, 0), 3)
         CloseWindow(w)
     End Sub
+
+    <Fact>
+    Public Sub RouteByElementsEnteredAndImported()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        NoMessages(Sub() w.RdnXianYuanFa.PerformClick())
+        w.DGV_XianYuan.Rows.Add(1, 0, 1000, 1000, 0, 1.0E+30, 1.0E+30, 500)
+        w.DGV_XianYuan.Rows.Add(2, 500, 1500, 1000, 0, 1.0E+30, 1.0E+30, 500)
+        w.DGV_SuQuXian.Rows.Add(1, 0, 100, 0)
+        w.DGV_SuQuXian.Rows.Add(2, 1000, 110, 0)
+        w.TABZuoBiao_DGV.Rows.Add(1, 600, 5, 90)
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
+        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        Assert.Equal(1600.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
+        Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
+        Assert.Equal({"当前文件中数据已读出"}, WithFile(DataFile("g-xy.csv"), Sub() w.ToolXianYuan.PerformClick()))
+        Assert.Equal(3, w.DGV_XianYuan.Rows.Count)
+        w.TABZuoBiao_DGV(1, 0).Value = 200
+        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        Assert.Equal(1200.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
+        CloseWindow(w)
+    End Sub
 End Class
