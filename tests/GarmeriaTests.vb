@@ -368,4 +368,29 @@ Public Class GarmeriaTests
         Assert.Equal(1200.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
         CloseWindow(w)
     End Sub
+
+    <Fact>
+    Public Sub TunnelSectionOverAndUnderBreakInBothModes()
+        Dim w = WindowWithRoute()
+        NoMessages(Sub() w.CalSuiDaoKongZhi.PerformClick())
+        WithFile(DataFile("g-sd.csv"), Sub() w.ToolStripSuiDong_ReadDuanMian.PerformClick())
+        Assert.Equal(10.0, Cell(w.CustomDataGridView_suiDongInput, 6, 0), 6)
+        Dim saved = Path.Combine(Path.GetTempPath(), "garmeria-section.csv")
+        Assert.Equal({"设计断面数据已保存"}, WithFile(saved, Sub() w.ToolStripSuiDong_SsaveDuanMian.PerformClick()))
+        Assert.Equal(File.ReadAllLines(DataFile("g-sd.csv")), File.ReadAllLines(saved))
+        w.ToolStripSuiDong_InputOrCal.PerformClick()
+        WithFile(DataFile("g-sdp.csv"), Sub() w.ToolStripSuiDong_ReadSiCeDian.PerformClick())
+        NoMessages(Sub() w.ToolStripSuiDong_CalDuanMian.PerformClick())
+        Dim grid = w.CustomDataGridView_suiDongOutput
+        Assert.Equal(2.0, Cell(grid, 5, 0), 3)
+        Assert.Equal(-3.0, Cell(grid, 4, 1), 3)
+        Assert.True(CDbl(Member(w, "Xscale")) > 0 AndAlso CDbl(Member(w, "Yscale")) > 0)
+        w.ToolStripSuiDong_selectXianLu.SelectedIndex = 1
+        WithFile(DataFile("g-sdr.csv"), Sub() w.ToolStripSuiDong_ReadSiCeDian.PerformClick())
+        Messages(Sub() w.ToolStripSuiDong_CalDuanMian.PerformClick())
+        Assert.Equal(100.0, Cell(grid, 6, 0), 3)
+        Assert.Equal(2.0, Cell(grid, 7, 0), 3)
+        Assert.Equal(2.0, Cell(grid, 5, 0), 3)
+        CloseWindow(w)
+    End Sub
 End Class
