@@ -393,4 +393,29 @@ Public Class GarmeriaTests
         Assert.Equal(2.0, Cell(grid, 5, 0), 3)
         CloseWindow(w)
     End Sub
+
+    <Fact>
+    Public Sub CrossfallAutomaticOnAStraightAndManualWithWidening()
+        Dim w = WindowWithRoute()
+        NoMessages(Sub() w.Rdb3D.PerformClick())
+        NoMessages(Sub() w.RdnZiDongBianPo.PerformClick())
+        w.YaoSuLuMianKuan.Text = "15" : w.TxtLuMianKuan.Text = "0.02"
+        w.YaoSuLuJianKuan.Text = "0.75" : w.TxtLuJianPo.Text = "0.04"
+        w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
+        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        Assert.Equal(101 - 5 * 0.02, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
+        NoMessages(Sub() w.RdnSouDongBianPo.PerformClick())
+        For Each table In {w.DGV_ZuoChaoGao, w.DGV_YouChaoGao}
+            table.Rows.Add(1, 0, 7.5, -3)
+            table.Rows.Add(2, 500, 7.5, -3)
+            table.Rows.Add(3, 1000, 9.5, -3)
+        Next
+        w.TABZuoBiao_DGV.Rows.Clear()
+        w.TABZuoBiao_DGV.Rows.Add(1, 750, 9, 90)
+        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        Assert.Equal(107.5 - 8.5 * 0.03 - 0.5 * 0.04, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
+        CloseWindow(w)
+    End Sub
 End Class
