@@ -60,7 +60,11 @@ Public Class GarmeriaTests
         Dim file = Path.Combine(Path.GetTempPath(), "garmeria-route.Dat")
         Dim w = WindowWithRoute()
         NoMessages(Sub() w.RdbPinMianZhongXin.PerformClick())
-        Assert.Equal(New String() {}, WithFile(file, Sub() w.ToolSaveAsCurrentWay.PerformClick()))
+        Dim copy = Path.Combine(Path.GetTempPath(), "garmeria-route-copy.Dat")
+        IO.File.Delete(file) : IO.File.Delete(copy)
+        Assert.Equal(New String() {}, WithFile(file, Sub() w.ToolSaveCurrentWay.PerformClick()))
+        Assert.Equal(New String() {}, WithFile(copy, Sub() w.ToolSaveAsCurrentWay.PerformClick()))
+        Assert.Equal(IO.File.ReadAllLines(file), IO.File.ReadAllLines(copy))
         NoMessages(Sub() w.ToolNewWay.PerformClick())
         Assert.Equal(1, w.DGV_PingJiaoDian.Rows.Count)
         WithFile(file, Sub() w.ToolOpenOldWay.PerformClick())
@@ -74,7 +78,8 @@ Public Class GarmeriaTests
         NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
         Assert.Equal(1100.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
         Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
-        CloseWindow(w)
+        Dim prompt = Messages(Sub() w.Close()).Single()
+        Assert.StartsWith("你修改了当前线路", prompt)
     End Sub
 
     <Fact>
@@ -160,6 +165,22 @@ Public Class GarmeriaTests
     Private Shared Function UsesCounted() As Integer
         Return CInt(File.ReadAllLines(Path.Combine(Environment.GetEnvironmentVariable("GARMERIA_SYSTEM_DIR"), "khlyc.dll"))(0))
     End Function
+
+    <Fact>
+    Public Sub AboutShowsTheSerialInFourGroups()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        Dim serial As String = Nothing
+        WithDialogs(Sub(f)
+                        Dim about = TryCast(f, AboutMe)
+                        If about Is Nothing Then Return
+                        serial = String.Join(" ", about.TextBoxXuliehao1.Text, about.TextBoxXuliehao2.Text, about.TextBoxXuliehao3.Text, about.TextBoxXuliehao4.Text)
+                        about.ButtonAboutMeOk.PerformClick()
+                    End Sub, Sub() w.AboutToolStripMenuItem.PerformClick())
+        Assert.Matches("^[0-9A-F]{4} [0-9A-F]{4} [0-9A-F]{4} [0-9A-F]{4}$", serial)
+        CloseWindow(w)
+    End Sub
 
     <Fact>
     Public Sub StartCountsAUse()
@@ -376,6 +397,7 @@ Public Class GarmeriaTests
         WithFile(DataFile("g-sd.csv"), Sub() w.ToolStripSuiDong_ReadDuanMian.PerformClick())
         Assert.Equal(10.0, Cell(w.CustomDataGridView_suiDongInput, 6, 0), 6)
         Dim saved = Path.Combine(Path.GetTempPath(), "garmeria-section.csv")
+        IO.File.Delete(saved)
         Assert.Equal({"设计断面数据已保存"}, WithFile(saved, Sub() w.ToolStripSuiDong_SsaveDuanMian.PerformClick()))
         Assert.Equal(File.ReadAllLines(DataFile("g-sd.csv")), File.ReadAllLines(saved))
         w.ToolStripSuiDong_InputOrCal.PerformClick()
