@@ -354,7 +354,7 @@ Public Class LuMianGuaXian
             ComTextBox.Text = text
         End If
     End Sub
-    Private Sub MenuCeLiang_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuCeLiang.Click
+    Private Sub MenuCeLiang_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuCeLiang.Click, BtnCeLiangJiSuan.Click
         CurrTotalStation.SendOrderToStation()
     End Sub
 
