@@ -139,7 +139,7 @@ Public Class ChaoGaoLineWay
                 End If
                 If GuoDuFangShi = ChaoGaoFangSi.PaoWuXianChaoGao Then '如果是抛物线加高，则用三次抛物线插入法
                     TuiFengDian = (LiCheng - Xiangyuan1.Licheng) / (Xiangyuan2.Licheng - Xiangyuan1.Licheng)
-                    LuMIanPoDu = Xiangyuan1.LumianPoDu + (Xiangyuan2.LumianPoDu - Xiangyuan1.LumianPoDu) * (1 - 3 * TuiFengDian * TuiFengDian + 2 * TuiFengDian * TuiFengDian * TuiFengDian)
+                    LuMIanPoDu = Xiangyuan1.LumianPoDu + (Xiangyuan2.LumianPoDu - Xiangyuan1.LumianPoDu) * (3 * TuiFengDian * TuiFengDian - 2 * TuiFengDian * TuiFengDian * TuiFengDian)
                 Else  '如果是过度直线加高，则用两点插入法
                     LuMIanPoDu = Xiangyuan1.LumianPoDu + (Xiangyuan2.LumianPoDu - Xiangyuan1.LumianPoDu) / (Xiangyuan2.Licheng - Xiangyuan1.Licheng) * (LiCheng - Xiangyuan1.Licheng)
                 End If

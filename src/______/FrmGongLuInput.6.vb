@@ -95,7 +95,7 @@ Partial Public Class FrmGongLuInput
                     If CLng(Me.CmbXianYuanXuHao.Text) = lngTotalXianYuan - 1 Then
                         Me.CmbXianYuanXuHao.Text = CInt(Me.CmbXianYuanXuHao.Text) + 1
                         LiSiLiChengPoint = Calculate.Gaus(newXianYuan.QiDianX, newXianYuan.QiDianY, newXianYuan.QiDianFangWeiHuDu, newXianYuan.XianYuanChang, newXianYuan.QiDianQuLvBanJing, newXianYuan.ZhongDianQulvBanJing, newXianYuan.XianYuanChang)
-                        TxtXianYuanQiDianZhuangHao.Text = newXianYuan.QiDianLiCheng + newXianYuan.XianYuanChang
+                        TxtXianYuanQiDianZhuangHao.Text = newXianYuan.QiDianZhuangHao + newXianYuan.XianYuanChang
                         TxtQiDianFangWei.Text = Calculate.RadToDeg(LiSiLiChengPoint.RightFaxian - 1.570796326794895) '转换成角度
                         TxtXianyuanX.Text = LiSiLiChengPoint.x
                         TxtXianyuanY.Text = LiSiLiChengPoint.y

@@ -372,18 +372,18 @@ Public Class LiChengToZuoBiao
         TxtJiSuanLiCheng.Text = Math.Round(CurrentWay.DuanLian.LiChengToZhuangHao(XieJiao.Licheng), 4)
         TxtJuZhong.Text = Math.Round(XieJiao.PianJu, 4)
         If CurrentWay.PinMianJiSuan = True Then
-            XieJiao = CurrentWay.GetWayCoordinates(XieJiao, 90)
+            XieJiao = CurrentWay.GetWayCoordinates(XieJiao, Math.PI / 2)
             TxtToolH.Enabled = False
             Label1.Enabled = False
         End If
         If CurrentWay.PinMianAndCenter = True Then
-            XieJiao = CurrentWay.GetWayCoordinates(XieJiao, 90)
+            XieJiao = CurrentWay.GetWayCoordinates(XieJiao, Math.PI / 2)
             TxtToolH.Enabled = True
             Label1.Enabled = True
             TxtToolH.Text = Math.Round(XieJiao.H, 4)
         End If
         If CurrentWay.PinMian3D = True Then
-            XieJiao = CurrentWay.GetWayCoordinates(XieJiao, 90, XieJiao.PianJu)
+            XieJiao = CurrentWay.GetWayCoordinates(XieJiao, Math.PI / 2, XieJiao.PianJu)
             TxtToolH.Enabled = True
             Label1.Enabled = True
             TxtToolH.Text = Math.Round(XieJiao.PianJuH, 4)

@@ -83,7 +83,7 @@ Public Class LianXuJiSuan
                 ' PianJuH.
                 If LstBack.Items.Count = 0 Then
                     With OutDian
-                        Title = "桩号，X，Y，H"
+                        Title = "序号,桩号,X,Y,H"
                         STRWrite = i & "," & CurrentWay.DuanLian.LiChengToZhuangHao(.Licheng) & "," & .x & "," & .y & "," & .PianJuH
                     End With
                 Else

@@ -185,7 +185,7 @@ Partial Public Class ZuoBiaoJiSuan
                         Exit Sub
                     End If
                     If TxtToolXieJiaoFen.Text = "" Then
-                        TxtToolXieJiaoFen.Text = "90"
+                        TxtToolXieJiaoFen.Text = "0"
                     End If
                     If Not IsNumeric(TxtToolXieJiaoFen.Text) Then
                         MsgBox("方位的分值需要数值!", MsgBoxStyle.Exclamation, "类型错误")
@@ -200,7 +200,7 @@ Partial Public Class ZuoBiaoJiSuan
                         Exit Sub
                     End If
                     If TxtToolXieJIaoMiao.Text = "" Then
-                        TxtToolXieJIaoMiao.Text = "90"
+                        TxtToolXieJIaoMiao.Text = "0"
                     End If
                     If Not IsNumeric(TxtToolXieJIaoMiao.Text) Then
                         MsgBox("方位的秒值需要数值!", MsgBoxStyle.Exclamation, "类型错误")
