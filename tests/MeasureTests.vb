@@ -5,18 +5,12 @@ Imports 公路计算程序
 ''' 测量; the stand-in's point fills the window's boxes and the window computes with it.
 ''' </summary>
 Public Class MeasureTests
-    Private Shared Function OpenRoute() As FrmGongLuInput
-        Dim main As New FrmGongLuInput
-        main.Show()
-        WithFile(DataFile("route.Dat"), Sub() main.MnuOpenOldLine.PerformClick())
-        Return main
-    End Function
 
     ''' <summary>Opens window T through the main menu item, measures the point (x, y, h) with the
     ''' stand-in of brand, and waits until done holds; returns the messages shown meanwhile.</summary>
     Private Shared Function Measure(Of T As Form)(ByVal open As Func(Of FrmGongLuInput, MenuItem), ByVal brand As String, ByVal x As String, ByVal y As String, ByVal h As String,
                                                  ByVal prepare As Action(Of T), ByVal done As Func(Of T, List(Of String), Boolean), ByVal check As Action(Of T)) As List(Of String)
-        Dim main = OpenRoute()
+        Dim main = AppTests.OpenRoute()
         Dim port = "/dev/ttyUSB1" & Array.IndexOf({"leica", "suijia", "topcon", "nikon", "south", "binde"}, brand)
         Dim station = StartStation(brand, x, y, h, port)
         open(main).PerformClick()

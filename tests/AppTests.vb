@@ -1,0 +1,61 @@
+Imports Microsoft.Win32
+Imports 公路计算程序
+
+''' <summary>公路计算程序: its start, route windows and tools, driven through their own handlers.</summary>
+Public Class AppTests
+    ''' <summary>Clears the trial state, as on a new machine.</summary>
+    Friend Shared Sub NewMachine()
+        Registry.Users.DeleteSubKeyTree("0001100101110011", False)
+    End Sub
+
+    Friend Shared Function OpenRoute(Optional ByVal name As String = "route.Dat") As FrmGongLuInput
+        NewMachine()
+        Dim main As New FrmGongLuInput
+        main.Show()
+        WithFile(DataFile(name), Sub() main.MnuOpenOldLine.PerformClick())
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub StartShowsTheTrialScreenThenTheMainWindow()
+        NewMachine()
+        Dim about As New FrmAbout
+        about.Show()
+        Assert.False(about.Btn1.Visible)
+        about.Close()
+        Dim main = Application.OpenForms.OfType(Of FrmGongLuInput)().Single()
+        Assert.True(main.Visible)
+        Messages(Sub() main.Close())
+    End Sub
+
+    <Fact>
+    Public Sub TrialRefusesAfterFiftyUsesAndAWrongCodeIsRefused()
+        NewMachine()
+        Try
+            Dim passed = 0
+            Dim texts = Messages(Sub()
+                                     While New Search().CheckCon() AndAlso passed < 60
+                                         passed += 1
+                                     End While
+                                 End Sub)
+            Assert.Equal(50, passed)
+            Assert.Equal({"你只能使用限制功能，请注册"}, texts)
+            Dim about As FrmAbout = Nothing
+            Messages(Sub() about = New FrmAbout)
+            about.Show()
+            Assert.True(about.Btn1.Visible)
+            Assert.Equal(4, about.FistCode.Text.Length)
+            about.SafeCode1.Text = "0000" : about.SafeCode2.Text = "0000" : about.SafeCode3.Text = "0000" : about.SafeCode4.Text = "0000"
+            Assert.Equal({"注册号错误"}, Messages(Sub() about.Btn1.PerformClick()))
+            Dim main As New FrmGongLuInput
+            Assert.Contains("你只能使用限制功能，请注册", Messages(Sub() main.MnuZuoBiaoToLicheng.PerformClick()))
+            Assert.Empty(Application.OpenForms.OfType(Of LiChengToZuoBiao)())
+            about.Hide()
+            For Each f In Application.OpenForms.OfType(Of FrmGongLuInput)().ToList()
+                Messages(Sub() f.Close())
+            Next
+        Finally
+            NewMachine()
+        End Try
+    End Sub
+End Class
