@@ -58,4 +58,34 @@ Public Class AppTests
             NewMachine()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ImportsTheTablesAndComputesWithThem()
+        NewMachine()
+        Dim main As New FrmGongLuInput
+        main.Show()
+        WithFile(DataFile("g-xy.csv"), Sub() main.MnuXianYuan.PerformClick())
+        Assert.Equal(2, CInt(CurrentWay.XianYuan.Count))
+        Assert.Equal("1000", main.TxtXianYuanQiDianZhuangHao.Text)
+        Assert.Equal({"文件中第1行格式有错"}, WithFile(DataFile("bad.csv"), Sub() main.MnuSuJiaoDian.PerformClick()))
+        WithFile(DataFile("g-jd.csv"), Sub() main.MnuPingJiaoDian.PerformClick())
+        WithFile(DataFile("g-su.csv"), Sub() main.MnuSuJiaoDian.PerformClick())
+        WithFile(DataFile("a-cg.csv"), Sub() main.MnuChaoGao.PerformClick())
+        Assert.Equal(2, CInt(CurrentWay.PingJiaoDian.Count))
+        Assert.Equal(3, CInt(CurrentWay.YouChaoGao.Count))
+        For Each choice In {main.RdnJiaoDianFa, main.Rdb3D, main.RdnSouDongBianPo, main.RdnGaoCiChaoGao}
+            choice.PerformClick()
+        Next
+        main.TxtLuJianPo.Text = "0.04" : main.YaoSuLuJianKuan.Text = "0.75"
+        NoMessages(Sub() main.MnuLiChengToZuoBiao.PerformClick())
+        Dim frm = Application.OpenForms.OfType(Of LiChengToZuoBiao)().Single()
+        frm.TxtJiSuanLiCheng.Text = "625" : frm.TxtJuZhong.Text = "5"
+        frm.TxtToolXieJiaoDu.Text = "90" : frm.TxtToolXieJiaoFen.Text = "" : frm.TxtToolXieJIaoMiao.Text = ""
+        NoMessages(Sub() frm.BtmLichengToZuoBiao.PerformClick())
+        Assert.Equal(1625.0, CDbl(frm.TxtToolXP.Text), 3)
+        Assert.Equal(1005.0, CDbl(frm.TxtToolYP.Text), 3)
+        Assert.Equal(106.25 + 5 * 2.625 / 100, CDbl(frm.TxtToolH.Text), 4)
+        frm.Close()
+        Messages(Sub() main.Close())
+    End Sub
 End Class
