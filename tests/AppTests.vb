@@ -88,4 +88,35 @@ Public Class AppTests
         frm.Close()
         Messages(Sub() main.Close())
     End Sub
+
+    <Fact>
+    Public Sub StationAndCoordinatesWithStakeOutFromAControlPoint()
+        Dim main = OpenRoute()
+        Dim points = Path.Combine(Path.GetTempPath(), "app-points.csv")
+        IO.File.Copy(DataFile("g-kz.csv"), points, True)
+        NoMessages(Sub() main.MnuLiChengToZuoBiao.PerformClick())
+        Dim frm = Application.OpenForms.OfType(Of LiChengToZuoBiao)().Single()
+        ClickOn(frm.CekFangYang)
+        Assert.Equal({"当前文件中数据已读出"}, WithFile(points, Sub() ClickOn(frm.ChkReadStation)))
+        frm.CbmStationPoint.SelectedIndex = 1
+        Assert.Equal("1200", frm.TxtStationX.Text)
+        frm.TxtStationName.Text = "K3" : frm.TxtStationX.Text = "1300" : frm.TxtStationY.Text = "990"
+        Assert.Equal({"当前测站点已加入为控制点"}, Messages(Sub() frm.BtmJiaoRuConPoint.PerformClick()))
+        frm.TxtJiSuanLiCheng.Text = "100" : frm.TxtJuZhong.Text = "5"
+        frm.TxtToolXieJiaoDu.Text = "90" : frm.TxtToolXieJiaoFen.Text = "0" : frm.TxtToolXieJIaoMiao.Text = "0"
+        NoMessages(Sub() frm.BtmLichengToZuoBiao.PerformClick())
+        Assert.Equal(1100.0, CDbl(frm.TxtToolXP.Text), 3)
+        Assert.Equal(1005.0, CDbl(frm.TxtToolYP.Text), 3)
+        Assert.Equal(Math.Sqrt(200 ^ 2 + 15 ^ 2), CDbl(frm.TxtDistance.Text), 3)
+        frm.TxtToolXP.Text = "1250" : frm.TxtToolYP.Text = "997"
+        NoMessages(Sub() frm.BtnZuoBiaoToLicheng.PerformClick())
+        Assert.Equal(250.0, CDbl(frm.TxtJiSuanLiCheng.Text), 3)
+        Assert.Equal(-3.0, CDbl(frm.TxtJuZhong.Text), 3)
+        Assert.Equal(Math.Sqrt(50 ^ 2 + 7 ^ 2), CDbl(frm.TxtDistance.Text), 3)
+        Messages(Sub() frm.Close())
+        Assert.Equal(3, IO.File.ReadAllLines(points).Length)
+        For Each f In Application.OpenForms.OfType(Of FrmGongLuInput)().ToList()
+            Messages(Sub() f.Close())
+        Next
+    End Sub
 End Class

@@ -119,4 +119,9 @@ Public Module Ui
         Dim texts = Messages(body)
         Assert.True(texts.Count = 0, "messages: " & String.Join(" | ", texts))
     End Sub
+
+    ''' <summary>Clicks a control that has no PerformClick (a check box), as a user's click does.</summary>
+    Public Sub ClickOn(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
 End Module
