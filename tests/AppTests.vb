@@ -119,4 +119,26 @@ Public Class AppTests
             Messages(Sub() f.Close())
         Next
     End Sub
+
+    <Fact>
+    Public Sub RouteIsSavedSavedAsNewAndReopened()
+        NewMachine()
+        Dim main As New FrmGongLuInput
+        main.Show()
+        WithFile(DataFile("g-jd.csv"), Sub() main.MnuPingJiaoDian.PerformClick())
+        WithFile(DataFile("g-su.csv"), Sub() main.MnuSuJiaoDian.PerformClick())
+        Dim first = Path.Combine(Path.GetTempPath(), "app-route.Dat"), second = Path.Combine(Path.GetTempPath(), "app-route-2.Dat")
+        IO.File.Delete(first) : IO.File.Delete(second)
+        Assert.Equal({"当前线路数据已保存"}, WithFile(first, Sub() main.MenuSaveCurrentData.PerformClick()))
+        Assert.Equal({"当前线路数据已保存"}, WithFile(second, Sub() main.MenuSaveAs.PerformClick()))
+        Assert.Equal(IO.File.ReadAllLines(first), IO.File.ReadAllLines(second))
+        main.MenuNewWay.PerformClick()
+        Assert.Equal(0, CInt(CurrentWay.PingJiaoDian.Count))
+        Assert.Equal("", CurrentWay.Name)
+        WithFile(second, Sub() main.MnuOpenOldLine.PerformClick())
+        Assert.Equal(2, CInt(CurrentWay.PingJiaoDian.Count))
+        Assert.Equal(2000.0, CDbl(CurrentWay.PingJiaoDian(2).x), 6)
+        Assert.Equal(2, CInt(CurrentWay.SuJiaoDian.Count))
+        Assert.StartsWith("你修改了当前线路", Messages(Sub() main.Close()).Single())
+    End Sub
 End Class
