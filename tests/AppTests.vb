@@ -141,4 +141,30 @@ Public Class AppTests
         Assert.Equal(2, CInt(CurrentWay.SuJiaoDian.Count))
         Assert.StartsWith("你修改了当前线路", Messages(Sub() main.Close()).Single())
     End Sub
+
+    <Fact>
+    Public Sub BatchCoordinatesAreWrittenToACsvFile()
+        Dim main = OpenRoute()
+        NoMessages(Sub() main.MnuPiLianJiSuan.PerformClick())
+        Dim frm = Application.OpenForms.OfType(Of LianXuJiSuan)().Single()
+        frm.TxtJiSuanQiZhuangHao.Text = "100" : frm.TxtJiSuanZongDianLICHeng.Text = "140"
+        frm.TxtPianJu.Text = "-4" : frm.TxtJianJu.Text = "20"
+        NoMessages(Sub() frm.BtnStartCal.PerformClick())
+        Assert.Equal(3, frm.CmbDian.Items.Count)
+        Dim file = Path.Combine(Path.GetTempPath(), "app-batch.csv")
+        IO.File.Delete(file)
+        Assert.Equal({"数据写入成功"}, WithFile(file, Sub() frm.BtnWriteToFile.PerformClick()))
+        Dim lines = IO.File.ReadAllLines(file)
+        Assert.Equal("序号,桩号,X,Y,H", lines(0))
+        Assert.Equal(4, lines.Length)
+        Dim row = lines(1).Split(","c).Select(Function(v) CDbl(v)).ToArray()
+        Assert.Equal({1, 100, 1100, 996}, row.Take(4).ToArray())
+        frm.LstTO.SelectedItem = "Y" : frm.BtnDanXuanTo.PerformClick()
+        frm.LstTO.SelectedItem = "桩号" : frm.BtnDanXuanTo.PerformClick()
+        IO.File.Delete(file)
+        WithFile(file, Sub() frm.BtnWriteToFile.PerformClick())
+        Assert.Equal({"序号,Y,桩号", "3,996,140"}, {IO.File.ReadAllLines(file)(0), IO.File.ReadAllLines(file)(3)})
+        frm.Close()
+        Messages(Sub() main.Close())
+    End Sub
 End Class
