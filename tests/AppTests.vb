@@ -167,4 +167,56 @@ Public Class AppTests
         frm.Close()
         Messages(Sub() main.Close())
     End Sub
+
+    <Fact>
+    Public Sub CommonCalculationsOnAllFourTabs()
+        NewMachine()
+        Dim main As New FrmGongLuInput
+        main.Show()
+        main.MnuZuoBiaoZF.PerformClick()
+        Dim frm = Application.OpenForms.OfType(Of ZuoBiaoJiSuan)().Single()
+        frm.TabControTool.SelectedIndex = 0
+        frm.TxtAX.Text = "1000" : frm.TxtAY.Text = "1000"
+        frm.TxtFanngDu.Text = "30" : frm.TxtFanngfen.Text = "0" : frm.TxtFanngMiao.Text = "0" : frm.txtPingJu.Text = "100"
+        NoMessages(Sub() frm.BtnZuoBianRec.PerformClick())
+        Assert.Equal(1086.6025, CDbl(frm.txtQianDianX.Text), 4)
+        Assert.Equal(1050.0, CDbl(frm.TxtQianDianY.Text), 4)
+        frm.txtQianDianX.Text = "1000" : frm.TxtQianDianY.Text = "1100"
+        NoMessages(Sub() frm.BtnZuoBianPol.PerformClick())
+        Assert.Equal({"100", "90"}, {frm.txtPingJu.Text, frm.TxtFanngDu.Text})
+
+        frm.TabControTool.SelectedIndex = 1
+        frm.TxtToolRA.Text = "1E+30" : frm.TxtTooolRB.Text = "1E+30" : frm.TxtToolLS.Text = "100"
+        frm.TxtToolXA.Text = "1000" : frm.TxtToolYA.Text = "1000" : frm.TxtToolFangweiDu.Text = "0"
+        frm.RdnZenSuan.PerformClick()
+        frm.TxtToolJuADian.Text = "50" : frm.TxtToolPianJu.Text = "2"
+        frm.TxtToolXieJiaoDu.Text = "90" : frm.TxtToolXieJiaoFen.Text = "" : frm.TxtToolXieJIaoMiao.Text = ""
+        NoMessages(Sub() frm.BtnToolXianYuanOK.PerformClick())
+        Assert.Equal(1050.0, CDbl(frm.TxtToolXP.Text), 4)
+        Assert.Equal(1002.0, CDbl(frm.TxtToolYP.Text), 4)
+        frm.RdnFanSuan.PerformClick()
+        frm.TxtToolXP.Text = "1030" : frm.TxtToolYP.Text = "995"
+        NoMessages(Sub() frm.BtnToolXianYuanOK.PerformClick())
+        Assert.Equal(30.0, CDbl(frm.TxtToolJuADian.Text), 3)
+        Assert.Equal(-5.0, CDbl(frm.TxtToolPianJu.Text), 3)
+
+        frm.TabControTool.SelectedIndex = 2
+        frm.TxtFirstStartX.Text = "1000" : frm.TxtFirstStartY.Text = "1000"
+        frm.TxtFirstEndX.Text = "1000" : frm.TxtFirstEndY.Text = "1100"
+        frm.TxtChangeX.Text = "10" : frm.TxtChangeY.Text = "0"
+        NoMessages(Sub() frm.BtmSiGongCal.PerformClick())
+        Assert.Equal({"90", "1000", "1010"}, {frm.TxtXuanZuanDu.Text, frm.TxtResultX.Text, frm.TxtResultY.Text})
+        frm.TxtChangeX.Text = "1000" : frm.TxtChangeY.Text = "1010"
+        NoMessages(Sub() frm.BtmDaDiCal.PerformClick())
+        Assert.Equal({"10", "0"}, {frm.TxtResultX.Text, frm.TxtResultY.Text})
+
+        frm.TabControTool.SelectedIndex = 3
+        frm.TxtZhuiPoXo.Text = "1000" : frm.TxtZhuiPoYo.Text = "1000" : frm.TxtZhuiPoHo.Text = "100"
+        frm.TxtZhuiPoab.Text = "1" : frm.TxtZhuiPoAPo.Text = "1" : frm.TxtZhuiPoAfangWei.Text = "45"
+        frm.TxtZhuiPoSiX.Text = "1003" : frm.TxtZhuiPoSiY.Text = "1004" : frm.TxtZhuiPoSiH.Text = "96"
+        NoMessages(Sub() frm.BtmZhuiPoCal.PerformClick())
+        Assert.Equal(1.0, CDbl(frm.TxtZhuiPoReGao.Text), 3)
+        frm.Close()
+        Messages(Sub() main.Close())
+    End Sub
 End Class
