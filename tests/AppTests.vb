@@ -219,4 +219,33 @@ Public Class AppTests
         frm.Close()
         Messages(Sub() main.Close())
     End Sub
+
+    <Fact>
+    Public Sub TunnelSectionIsSavedReadAndUsedInBothModes()
+        Dim main = OpenRoute()
+        main.MnuSuiDong.PerformClick()
+        Dim frm = Application.OpenForms.OfType(Of SuiDong)().Single()
+        frm.CmbJieDian.Text = "1"
+        frm.TxtXianyuanX.Text = "0" : frm.TxtXianyuanY.Text = "0" : frm.TxtQiDianFangWei.Text = "0"
+        frm.TxtXianyuanQiR.Text = "1E+30" : frm.TxtXianYuanZhongR.Text = "1E+30" : frm.TxtXianyuanLs.Text = "10"
+        NoMessages(Sub() frm.BtnNext.PerformClick())
+        Dim file = Path.Combine(Path.GetTempPath(), "app-section.csv")
+        IO.File.Delete(file)
+        Assert.Equal({"设计断面数据已保存"}, WithFile(file, Sub() frm.BtnWrite.PerformClick()))
+        Assert.Equal({"1", "1,0,0,0,1E+30,1E+30,10"}, IO.File.ReadAllLines(file))
+        WithFile(file, Sub() frm.BtnRead.PerformClick())
+        ClickOn(frm.ChkSuDuanMian)
+        frm.RdnDanDu.Checked = True
+        frm.TxtSiCeX.Text = "5" : frm.TxtSiCeY.Text = "2" : frm.TxtSiCeH.Text = "0"
+        NoMessages(Sub() frm.BtnStartCal.PerformClick())
+        Assert.Equal(2.0, CDbl(frm.TxtChaoWa.Text), 3)
+        frm.RdnJiaoRuXianLu.Checked = True
+        frm.TxtSiCeX.Text = "1100" : frm.TxtSiCeY.Text = "1002" : frm.TxtSiCeH.Text = "103"
+        NoMessages(Sub() frm.BtnStartCal.PerformClick())
+        Assert.Equal(100.0, CDbl(frm.TxtZhuangHao.Text), 3)
+        Assert.Equal(2.0, CDbl(frm.TxtPianJu.Text), 3)
+        Assert.Equal(2.0, CDbl(frm.TxtChaoWa.Text), 3)
+        frm.Close()
+        Messages(Sub() main.Close())
+    End Sub
 End Class
