@@ -248,4 +248,25 @@ Public Class AppTests
         frm.Close()
         Messages(Sub() main.Close())
     End Sub
+
+    <Fact>
+    Public Sub CrossSectionPointsAreStoredPerSectionAndWrittenOnClose()
+        Dim main = OpenRoute()
+        NoMessages(Sub() main.MenuItem3.PerformClick())
+        Dim frm = Application.OpenForms.OfType(Of DuanMianCeLiang)().Single()
+        Dim file = Path.Combine(Path.GetTempPath(), "app-sections.csv")
+        IO.File.Delete(file)
+        For Each p In {("300", "1300", "996", "102"), ("300", "1300", "1005", "101"), ("400", "1400", "997", "103")}
+            frm.TxtSuoCeZhuanHao.Text = p.Item1
+            frm.TxtSiCeX.Text = p.Item2 : frm.TxtSiCeY.Text = p.Item3 : frm.TxtSiCeH.Text = p.Item4
+            NoMessages(Sub() frm.BtnStartCal.PerformClick())
+            Assert.True(IsNumeric(frm.TxtResult.Text))
+            WithFile(file, Sub() frm.BtnWriteResults.PerformClick())
+        Next
+        Messages(Sub() frm.Close())
+        Dim lines = IO.File.ReadAllLines(file)
+        Assert.Equal(6, lines.Length)
+        Assert.Equal({"300", "4,-1", "5,-2", "400", "3,-1", ""}, lines)
+        Messages(Sub() main.Close())
+    End Sub
 End Class
