@@ -269,4 +269,18 @@ Public Class AppTests
         Assert.Equal({"300", "4,-1", "5,-2", "400", "3,-1", ""}, lines)
         Messages(Sub() main.Close())
     End Sub
+
+    <Fact>
+    Public Sub CutAndFillSlopeStakeOut()
+        Dim main = OpenRoute()
+        NoMessages(Sub() main.MnuBianPo.PerformClick())
+        Dim frm = Application.OpenForms.OfType(Of BianPoJiSuan)().Single()
+        frm.TxtSiCeX.Text = "1200" : frm.TxtSiCeY.Text = "1012" : frm.TxtSiCeH.Text = "98"
+        NoMessages(Sub() frm.BtnStartCal.PerformClick())
+        Assert.Equal(200.0, CDbl(frm.TxtZhuangHao.Text), 3)
+        Assert.Equal(12.0, Math.Abs(CDbl(frm.TxtPianJu.Text)), 3)
+        Assert.Equal({"4", "-3", "-4"}, {frm.TxtChaoWa.Text, frm.TxtJuFirstGao.Text, frm.TxtJuZhongGao.Text})
+        frm.Close()
+        Messages(Sub() main.Close())
+    End Sub
 End Class
