@@ -283,4 +283,24 @@ Public Class AppTests
         frm.Close()
         Messages(Sub() main.Close())
     End Sub
+
+    <Fact>
+    Public Sub PavementStringlineByLevelAndWithoutMeasuring()
+        Dim main = OpenRoute()
+        NoMessages(Sub() main.MnuLuMianGuaXian.PerformClick())
+        Dim frm = Application.OpenForms.OfType(Of LuMianGuaXian)().Single()
+        frm.RadnLevelStation.PerformClick()
+        frm.TBXBenchMarkH.Text = "100" : frm.TxtHousidusu.Text = "1.5" : frm.TxtQianSiduSu.Text = "0.4"
+        frm.TxtZhuangHao.Text = "100" : frm.TxtPianJu.Text = "3"
+        NoMessages(Sub() frm.BtnStartCal.PerformClick())
+        Assert.Equal(101.1, CDbl(frm.TxtSiCeH.Text), 4)
+        Assert.Equal(101.0, CDbl(frm.TxtSeJiGao.Text), 4)
+        Assert.Equal(0.1, CDbl(frm.TxtChaoWa.Text), 4)
+        ClickOn(frm.CBXBuyaoCeLiang)
+        frm.TxtZhuangHao.Text = "500" : frm.TxtPianJu.Text = "-2"
+        NoMessages(Sub() frm.BtnStartCal.PerformClick())
+        Assert.Equal(105.0, CDbl(frm.TxtSeJiGao.Text), 4)
+        frm.Close()
+        Messages(Sub() main.Close())
+    End Sub
 End Class
