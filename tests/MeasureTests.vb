@@ -9,7 +9,7 @@ Public Class MeasureTests
     ''' <summary>Opens window T through the main menu item, measures the point (x, y, h) with the
     ''' stand-in of brand, and waits until done holds; returns the messages shown meanwhile.</summary>
     Private Shared Function Measure(Of T As Form)(ByVal open As Func(Of FrmGongLuInput, MenuItem), ByVal brand As String, ByVal x As String, ByVal y As String, ByVal h As String,
-                                                 ByVal prepare As Action(Of T), ByVal done As Func(Of T, List(Of String), Boolean), ByVal check As Action(Of T)) As List(Of String)
+                                                 ByVal prepare As Action(Of T), ByVal done As Func(Of T, List(Of String), Boolean), ByVal check As Action(Of T), Optional ByVal trigger As String = "MenuCeLiang") As List(Of String)
         Dim main = AppTests.OpenRoute()
         Dim port = "/dev/ttyUSB1" & Array.IndexOf({"leica", "suijia", "topcon", "nikon", "south", "binde"}, brand)
         Dim station = StartStation(brand, x, y, h, port)
@@ -23,7 +23,8 @@ Public Class MeasureTests
                             If MessageText(f) IsNot Nothing Then texts.Add(MessageText(f)) : f.Close()
                         End Sub,
                         Sub()
-                            CType(Member(frm, "MenuCeLiang"), MenuItem).PerformClick()
+                            Dim control = Member(frm, trigger)
+                            If TypeOf control Is Button Then CType(control, Button).PerformClick() Else CType(control, MenuItem).PerformClick()
                             Assert.True(WaitFor(Function() done(frm, texts)), "the window computed with the measured point")
                         End Sub)
             check(frm)
@@ -89,7 +90,7 @@ Public Class MeasureTests
             Sub(f)
                 Assert.Equal(400.0, CDbl(f.TxtZhuangHao.Text), 3)
                 Assert.Equal(3.0, Math.Abs(CDbl(f.TxtPianJu.Text)), 3)
-            End Sub)
+            End Sub, "BtnCeLiangJiSuan")
     End Sub
 
     <Fact>
