@@ -303,4 +303,23 @@ Public Class AppTests
         frm.Close()
         Messages(Sub() main.Close())
     End Sub
+
+    <Fact>
+    Public Sub KeypadFillsABoxInEachToolWindow()
+        Dim main = OpenRoute()
+        Dim windows As New List(Of (MenuItem, Type, String)) From {
+            (main.MnuZuoBiaoZF, GetType(ZuoBiaoJiSuan), "TxtAX"), (main.MnuSuiDong, GetType(SuiDong), "TxtXianyuanX"),
+            (main.MnuLiChengToZuoBiao, GetType(LiChengToZuoBiao), "TxtJiSuanLiCheng"), (main.MnuPiLianJiSuan, GetType(LianXuJiSuan), "TxtPianJu"),
+            (main.MenuItem3, GetType(DuanMianCeLiang), "TxtSuoCeZhuanHao"), (main.MnuLuMianGuaXian, GetType(LuMianGuaXian), "TxtSiCeX"),
+            (main.MnuBianPo, GetType(BianPoJiSuan), "TxtSiCeX")}
+        For Each w In windows
+            NoMessages(Sub() w.Item1.PerformClick())
+            Dim frm = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType() Is w.Item2)
+            Dim box = CType(Member(frm, w.Item3), TextBox)
+            Assert.True(TypeOnKeypad(box, "12.5") = 1, w.Item2.Name)
+            Assert.Equal("12.5", box.Text)
+            Messages(Sub() frm.Close())
+        Next
+        Messages(Sub() main.Close())
+    End Sub
 End Class

@@ -124,4 +124,23 @@ Public Module Ui
     Public Sub ClickOn(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
+
+    ''' <summary>Focuses box, answers the keypad it opens with value, and returns how often the
+    ''' keypad opened.</summary>
+    Public Function TypeOnKeypad(ByVal box As TextBox, ByVal value As String) As Integer
+        Dim openings = 0
+        WithDialogs(Sub(f)
+                        Dim pad = TryCast(f, 公路计算程序.NumInput)
+                        If pad Is Nothing Then Return
+                        openings += 1
+                        pad.TxtNumInput.Text = value
+                        pad.BtnOK.PerformClick()
+                    End Sub,
+                    Sub()
+                        box.Focus()
+                        WaitFor(Function() openings > 0 AndAlso box.Text = value, 3)
+                        WaitFor(Function() False, 1)
+                    End Sub)
+        Return openings
+    End Function
 End Module
