@@ -322,4 +322,71 @@ Public Class AppTests
         Next
         Messages(Sub() main.Close())
     End Sub
+
+    Private Shared Function PageOf(ByVal c As Control) As TabPage
+        While Not TypeOf c Is TabPage
+            c = c.Parent
+        End While
+        Return CType(c, TabPage)
+    End Function
+
+    Private Shared Sub Enter(ByVal main As FrmGongLuInput, ByVal nextButton As Button, ByVal ParamArray boxes() As (TextBox, String))
+        For Each b In boxes
+            b.Item1.Text = b.Item2
+        Next
+        Dim texts = Messages(Sub() nextButton.PerformClick())
+        Assert.True(texts.Count = 0, String.Join("|", texts) & " / " & String.Join(",", boxes.Select(Function(b) b.Item1.Name & "=" & b.Item1.Text)))
+    End Sub
+
+    <Fact>
+    Public Sub RouteEnteredOnTheTabsByIntersectionPointsAndByElements()
+        NewMachine()
+        Dim main As New FrmGongLuInput
+        main.Show()
+        main.TabCnlXianLuCanSu.SelectedTab = main.pagePingJiaoDian
+        For Each jd In {("0", "1000", "1000"), ("500", "1500", "1000"), ("1000", "1500", "1500")}
+            Enter(main, main.BtnNext, (main.textLicheng, jd.Item1), (main.TxtQidianX, jd.Item2), (main.TxtQidianY, jd.Item3),
+                  (main.TxtLs1, "0"), (main.TxtLs2, "0"), (main.TxtR, "100"))
+        Next
+        Assert.Equal(3, CInt(CurrentWay.PingJiaoDian.Count))
+        For Each su In {("0", "100"), ("1000", "110")}
+            main.TabCnlXianLuCanSu.SelectedTab = CType(main.PlnSuJiaoDian.Parent, TabPage)
+            Enter(main, main.BtnSuQuXianNext, (main.TxtSuQiDianLiCheng, su.Item1), (main.TxtSuQiDianGaoCheng, su.Item2), (main.TxtSuQuXiaR, "1000"))
+        Next
+        Assert.Equal(2, CInt(CurrentWay.SuJiaoDian.Count))
+        main.Rdb3D.PerformClick()
+        main.TabCnlXianLuCanSu.SelectedTab = PageOf(main.TxtChaoGaoZuoLiCheng)
+        For Each cg In {"0", "500", "1000"}
+            Enter(main, main.BtmChaoGaoZuoNext, (main.TxtChaoGaoZuoLiCheng, cg), (main.TxtChaoGaoZuoLuKuan, "7.5"), (main.TxtChaoGaoZuoPoDu, "2"))
+        Next
+        Assert.Equal(3, CInt(CurrentWay.ZuoChaoGao.Count))
+        main.TabCnlXianLuCanSu.SelectedTab = PageOf(main.TxtZuoBianPoLicheng)
+        main.TxtZuoPoDuanMianPingJu.Text = "2" : main.TxtZuoPoDuanMianGaoCha.Text = "-1"
+        NoMessages(Sub() main.BtmZuoPoDuanMianNext.PerformClick())
+        Enter(main, main.BtmZuoBianPoNext, (main.TxtZuoBianPoLicheng, "0"))
+        Assert.Equal(1, CInt(CurrentWay.ZuoBianPo.Count))
+        main.YaoSuLuJianKuan.Text = "0.75" : main.TxtLuJianPo.Text = "0.04"
+        NoMessages(Sub() main.MnuLiChengToZuoBiao.PerformClick())
+        Dim frm = Application.OpenForms.OfType(Of LiChengToZuoBiao)().Single()
+        For Each p In {("300", 1300.0, 1000.0), ("700", 1500.0, 1100 + 700 - (400 + Math.PI * 50))}
+            frm.TxtJiSuanLiCheng.Text = p.Item1 : frm.TxtJuZhong.Text = "0" : frm.TxtToolXieJiaoDu.Text = "90"
+            NoMessages(Sub() frm.BtmLichengToZuoBiao.PerformClick())
+            Assert.Equal(p.Item2, CDbl(frm.TxtToolXP.Text), 3)
+            Assert.Equal(p.Item3, CDbl(frm.TxtToolYP.Text), 3)
+        Next
+        frm.Close()
+
+        main.RdnXianYuanFa.PerformClick()
+        main.TabCnlXianLuCanSu.SelectedTab = CType(main.PnlXianYuan.Parent, TabPage)
+        Enter(main, main.BtnXianYuanNext, (main.TxtXianYuanQiDianZhuangHao, "0"), (main.TxtXianyuanX, "1000"), (main.TxtXianyuanY, "1000"),
+              (main.TxtQiDianFangWei, "0"), (main.TxtXianyuanQiR, "1E+30"), (main.TxtXianYuanZhongR, "1E+30"), (main.TxtXianyuanLs, "500"))
+        Assert.Equal("500", main.TxtXianYuanQiDianZhuangHao.Text)
+        Assert.Equal(1500.0, CDbl(main.TxtXianyuanX.Text), 3)
+        Assert.Equal(1, CInt(CurrentWay.XianYuan.Count))
+        main.TabCnlXianLuCanSu.SelectedTab = CType(main.PlnSuJiaoDian.Parent, TabPage)
+        ClickOn(main.CkbDuanLian)
+        Enter(main, main.BtnDuanLianNext, (main.TxtDuanLianLaoZhuangHao, "600"), (main.TxtDuanLianQuZhuangHao, "610"))
+        Assert.Equal(1, CInt(CurrentWay.DuanLian.Count))
+        Messages(Sub() main.Close())
+    End Sub
 End Class
