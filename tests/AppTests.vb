@@ -19,11 +19,15 @@ Public Class AppTests
     <Fact>
     Public Sub StartShowsTheTrialScreenThenTheMainWindow()
         NewMachine()
+        For Each f In Application.OpenForms.OfType(Of FrmGongLuInput)().ToList()
+            Messages(Sub() f.Close())
+        Next
         Dim about As New FrmAbout
         about.Show()
         Assert.False(about.Btn1.Visible)
+        Dim before = Application.OpenForms.OfType(Of FrmGongLuInput)().ToList()
         about.Close()
-        Dim main = Application.OpenForms.OfType(Of FrmGongLuInput)().Single()
+        Dim main = Application.OpenForms.OfType(Of FrmGongLuInput)().Except(before).Single()
         Assert.True(main.Visible)
         Messages(Sub() main.Close())
     End Sub
@@ -125,6 +129,7 @@ Public Class AppTests
         NewMachine()
         Dim main As New FrmGongLuInput
         main.Show()
+        main.MenuNewWay.PerformClick()
         WithFile(DataFile("g-jd.csv"), Sub() main.MnuPingJiaoDian.PerformClick())
         WithFile(DataFile("g-su.csv"), Sub() main.MnuSuJiaoDian.PerformClick())
         Dim first = Path.Combine(Path.GetTempPath(), "app-route.Dat"), second = Path.Combine(Path.GetTempPath(), "app-route-2.Dat")
