@@ -256,16 +256,7 @@ Public Class BianPoJiSuan
 
     Private Sub FrmCurrSetPort_PortOK(ByVal NeedOpenPortName As PortAtt)
         CurrPortatt = NeedOpenPortName
-        With CurrTotalStation
-            .PortName = CurrPortatt.PortName
-            .BaudRate = CurrPortatt.BaudRate
-            .DataBits = CurrPortatt.DataBits
-            .StopBits = CurrPortatt.StopBits
-            .Parity = CurrPortatt.Parity
-            .Handshake = CurrPortatt.Handshake
-            .TotalName = CurrPortatt.TotalName
-            .RecivePoint()
-        End With
+        CurrTotalStation.RecivePoint(CurrPortatt)
         FrmCurrSetPort.Close()
     End Sub
 

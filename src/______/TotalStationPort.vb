@@ -111,6 +111,20 @@ Public Class TotalStationPort
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Takes the port settings chosen in ComSet, then opens the port as RecivePoint() does.
+    ''' </summary>
+    Public Sub RecivePoint(ByVal Att As PortAtt)
+        Me.PortName = Att.PortName
+        Me.BaudRate = Att.BaudRate
+        Me.DataBits = Att.DataBits
+        Me.StopBits = Att.StopBits
+        Me.Parity = Att.Parity
+        Me.Handshake = Att.Handshake
+        Me.TotalName = Att.TotalName
+        RecivePoint()
+    End Sub
+
     Public Sub CloseTotalStation()
         ' Any error while closing is swallowed.
         Try
