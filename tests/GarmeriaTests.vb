@@ -28,6 +28,13 @@ Public Class GarmeriaTests
         GetType(ContextMenuStrip).GetMethod("SetSourceControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.RightClickMenu, {grid})
     End Sub
 
+    ''' <summary>Runs 桩号计算坐标 on the rows of the coordinate grid, staking out from (1000, 1000).</summary>
+    Friend Shared Sub StationToCoordinates(ByVal w As GongLuGongCheng)
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
+        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
+        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+    End Sub
+
     Friend Shared Sub CloseWindow(ByVal w As GongLuGongCheng)
         Messages(Sub() w.Close())
     End Sub
@@ -40,9 +47,7 @@ Public Class GarmeriaTests
     Public Sub StationToCoordinatesAndBack()
         Dim w = WindowWithRoute()
         w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
-        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        StationToCoordinates(w)
         Assert.Equal(1100.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
         Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
         Assert.Equal(101.0, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
@@ -73,9 +78,7 @@ Public Class GarmeriaTests
         Assert.Equal(3, w.DGV_PingJiaoDian.Rows.Count)
         Assert.Equal(2000.0, Cell(w.DGV_PingJiaoDian, 3, 1), 6)
         w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
-        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        StationToCoordinates(w)
         Assert.Equal(1100.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
         Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
         Dim prompt = Messages(Sub() w.Close()).Single()
@@ -120,9 +123,7 @@ Public Class GarmeriaTests
         w.TxtLuJianPo.Text = "4"
         w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
         w.TABZuoBiao_DGV.Rows.Add(2, 100, -5, 90)
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
-        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        StationToCoordinates(w)
         Assert.Equal(101 - 0.15, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
         Assert.Equal(101 + 0.1, Cell(w.TABZuoBiao_DGV, 6, 1), 4)
         CloseWindow(w)
@@ -244,9 +245,7 @@ Public Class GarmeriaTests
         w.YaoSuLuJianKuan.Text = "0.75"
         w.TxtLuJianPo.Text = "4"
         w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
-        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        StationToCoordinates(w)
         Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
         Assert.Equal(101 - 0.15, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
         Assert.Equal({"文件中第1行格式有错"}, WithFile(DataFile("bad.csv"), Sub() w.ToolSuJiaoDian.PerformClick()))
@@ -377,15 +376,13 @@ Public Class GarmeriaTests
         w.DGV_SuQuXian.Rows.Add(1, 0, 100, 0)
         w.DGV_SuQuXian.Rows.Add(2, 1000, 110, 0)
         w.TABZuoBiao_DGV.Rows.Add(1, 600, 5, 90)
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
-        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        StationToCoordinates(w)
         Assert.Equal(1600.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
         Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
         Assert.Equal({"当前文件中数据已读出"}, WithFile(DataFile("g-xy.csv"), Sub() w.ToolXianYuan.PerformClick()))
         Assert.Equal(3, w.DGV_XianYuan.Rows.Count)
         w.TABZuoBiao_DGV(1, 0).Value = 200
-        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        StationToCoordinates(w)
         Assert.Equal(1200.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
         CloseWindow(w)
     End Sub
@@ -424,9 +421,7 @@ Public Class GarmeriaTests
         w.YaoSuLuMianKuan.Text = "15" : w.TxtLuMianKuan.Text = "0.02"
         w.YaoSuLuJianKuan.Text = "0.75" : w.TxtLuJianPo.Text = "0.04"
         w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_X").Text = "1000"
-        w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "1000"
-        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        StationToCoordinates(w)
         Assert.Equal(101 - 5 * 0.02, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
         NoMessages(Sub() w.RdnSouDongBianPo.PerformClick())
         For Each table In {w.DGV_ZuoChaoGao, w.DGV_YouChaoGao}
@@ -436,7 +431,7 @@ Public Class GarmeriaTests
         Next
         w.TABZuoBiao_DGV.Rows.Clear()
         w.TABZuoBiao_DGV.Rows.Add(1, 750, 9, 90)
-        NoMessages(Sub() w.TabZuoBiaoToolBut_ZHtoZB.PerformClick())
+        StationToCoordinates(w)
         Assert.Equal(107.5 - 8.5 * 0.03 - 0.5 * 0.04, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
         CloseWindow(w)
     End Sub
