@@ -112,6 +112,7 @@ Public Class AppTests
         Assert.Equal(1100.0, CDbl(frm.TxtToolXP.Text), 3)
         Assert.Equal(1005.0, CDbl(frm.TxtToolYP.Text), 3)
         Assert.Equal(Math.Sqrt(200 ^ 2 + 15 ^ 2), CDbl(frm.TxtDistance.Text), 3)
+        Assert.Equal("0º0'0''", frm.TxtQiXianFangWei.Text)
         frm.TxtToolXP.Text = "1250" : frm.TxtToolYP.Text = "997"
         NoMessages(Sub() frm.BtnZuoBiaoToLicheng.PerformClick())
         Assert.Equal(250.0, CDbl(frm.TxtJiSuanLiCheng.Text), 3)
@@ -388,6 +389,15 @@ Public Class AppTests
         Assert.Equal("500", main.TxtXianYuanQiDianZhuangHao.Text)
         Assert.Equal(1500.0, CDbl(main.TxtXianyuanX.Text), 3)
         Assert.Equal(1, CInt(CurrentWay.XianYuan.Count))
+        NoMessages(Sub() main.MnuZuoBiaoToLicheng.PerformClick())
+        frm = Application.OpenForms.OfType(Of LiChengToZuoBiao)().Single()
+        For Each p In {("1003", 3.0), ("996", -4.0)}
+            frm.TxtToolXP.Text = "1200" : frm.TxtToolYP.Text = p.Item1
+            NoMessages(Sub() frm.BtnZuoBiaoToLicheng.PerformClick())
+            Assert.Equal(200.0, CDbl(frm.TxtJiSuanLiCheng.Text), 3)
+            Assert.Equal(p.Item2, CDbl(frm.TxtJuZhong.Text), 3)
+        Next
+        frm.Close()
         main.TabCnlXianLuCanSu.SelectedTab = CType(main.PlnSuJiaoDian.Parent, TabPage)
         ClickOn(main.CkbDuanLian)
         Enter(main, main.BtnDuanLianNext, (main.TxtDuanLianLaoZhuangHao, "600"), (main.TxtDuanLianQuZhuangHao, "610"))
