@@ -77,6 +77,12 @@ Public Class GarmeriaTests
         Assert.False(w.RdbLuXianWaTian.Checked)
         Assert.Equal(3, w.DGV_PingJiaoDian.Rows.Count)
         Assert.Equal(2000.0, Cell(w.DGV_PingJiaoDian, 3, 1), 6)
+        w.YaoSuLuMianKuan.Text = "15" : w.TxtLuJianPo.Text = "0.04"
+        NoMessages(Sub() w.Rdb3D.PerformClick())
+        NoMessages(Sub() w.ToolSaveCurrentWay.PerformClick())
+        NoMessages(Sub() w.ToolNewWay.PerformClick())
+        WithFile(file, Sub() w.ToolOpenOldWay.PerformClick())
+        Assert.Equal("0.04", w.TxtLuJianPo.Text)
         w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
         StationToCoordinates(w)
         Assert.Equal(1100.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
@@ -118,14 +124,18 @@ Public Class GarmeriaTests
         w.DGV_ZuoChaoGao.Rows.Add(3, 1000, 7.5, 2)
         w.DGV_YouChaoGao.Rows.Add(1, 0, 7.5, -3)
         w.DGV_YouChaoGao.Rows.Add(2, 500, 7.5, -3)
-        w.DGV_YouChaoGao.Rows.Add(3, 1000, 7.5, -3)
+        w.DGV_YouChaoGao.Rows.Add(3, 1000, 7.5, 5)
         w.YaoSuLuJianKuan.Text = "0.75"
         w.TxtLuJianPo.Text = "4"
         w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
         w.TABZuoBiao_DGV.Rows.Add(2, 100, -5, 90)
+        w.TABZuoBiao_DGV.Rows.Add(3, 625, 5, 90)
+        NoMessages(Sub() w.RdnGaoCiChaoGao.PerformClick())
         StationToCoordinates(w)
         Assert.Equal(101 - 0.15, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
         Assert.Equal(101 + 0.1, Cell(w.TABZuoBiao_DGV, 6, 1), 4)
+        ' A quarter into the parabolic rise from -3 to 5: -3 + 8 * (3/16 - 2/64) = -1.75.
+        Assert.Equal(106.25 - 5 * 0.0175, Cell(w.TABZuoBiao_DGV, 6, 2), 4)
         CloseWindow(w)
     End Sub
 
@@ -159,7 +169,7 @@ Public Class GarmeriaTests
         Dim lines = File.ReadAllLines(Microsoft.Office.Interop.Excel.Worksheet.FileName)
         Assert.Equal(3, lines.Length)
         Assert.StartsWith("序号,", lines(0))
-        Assert.Equal("2,1000,110", lines(2))
+        Assert.Equal("2,1000,110,0", lines(2))
         CloseWindow(w)
     End Sub
 
@@ -263,10 +273,10 @@ Public Class GarmeriaTests
         NoMessages(Sub() w.BtnZuoBianRec.PerformClick())
         Assert.Equal(1086.6025, CDbl(w.txtQianDianX.Text), 4)
         Assert.Equal(1050.0, CDbl(w.TxtQianDianY.Text), 4)
-        w.txtQianDianX.Text = "1000" : w.TxtQianDianY.Text = "1100"
+        w.txtQianDianX.Text = "1086.6025404" : w.TxtQianDianY.Text = "1050"
         NoMessages(Sub() w.BtnZuoBianPol.PerformClick())
         Assert.Equal(100.0, CDbl(w.txtPingJu.Text), 6)
-        Assert.Equal({"90", "0", "0"}, {w.TxtFanngDu.Text, w.TxtFanngfen.Text, w.TxtFanngMiao.Text})
+        Assert.Equal({"30", "0", "0"}, {w.TxtFanngDu.Text, w.TxtFanngfen.Text, w.TxtFanngMiao.Text})
         CloseWindow(w)
     End Sub
 
@@ -276,6 +286,9 @@ Public Class GarmeriaTests
         Assert.Equal((30L, 0L, 0.0), (a.du, a.mm, a.ss))
         a = MainFunctionAndSub.RadToDuFenMiao((45 + 30 / 60 + 15.5 / 3600) * Math.PI / 180)
         Assert.Equal((45L, 30L, 15.5), (a.du, a.mm, a.ss))
+        a = MainFunctionAndSub.RadToDuFenMiao((1 + 1 / 60) * Math.PI / 180)
+        Assert.Equal((1L, 1L, 0.0), (a.du, a.mm, a.ss))
+        Assert.Equal((45 + 30 / 60) * Math.PI / 180, MainFunctionAndSub.DegToRad(45.3), 12)
     End Sub
 
     <Fact>
@@ -301,6 +314,7 @@ Public Class GarmeriaTests
         NewMachine()
         Dim w As New GongLuGongCheng
         w.Show()
+        Assert.Equal(85, w.ToolStripTBX_ZhuiPo_YuanXingX.Bounds.Width)
         w.ToolStripTBX_ZhuiPo_YuanXingX.Text = "1000" : w.ToolStripTBX_ZhuiPo_YuanXingY.Text = "1000" : w.ToolStripTBX_ZhuiPo_YuanXingH.Text = "100"
         w.ToolStripTBX_ZhuiPo_ab.Text = "1" : w.ToolStripTBX_ZhuiPo_am.Text = "1"
         w.ToolStripTBX_ZhuiPo_aDu.Text = "0" : w.ToolStripTBX_ZhuiPo_aFen.Text = "0" : w.ToolStripTBX_ZhuiPo_aMiao.Text = "0"
@@ -348,6 +362,8 @@ Public Class GarmeriaTests
         w.ToolStrip_Page_DanDianYuan_QidianX.Text = "1000" : w.ToolStrip_Page_DanDianYuan_QidianY.Text = "1000"
         w.ToolStrip_Page_DanDianYuan_QidianDu.Text = "0"
         WithFile(DataFile("g-dxy.csv"), Sub() w.ToolStrip_Page_DanDianYuan_ReadData.PerformClick())
+        w.DataGridVieW_Page_DanXianYuan.Rows.Add(3, 150, 0)
+        w.DataGridVieW_Page_DanXianYuan.CurrentCell = w.DataGridVieW_Page_DanXianYuan(1, 0)
         For Each row As DataGridViewRow In w.DataGridVieW_Page_DanXianYuan.Rows
             If Not row.IsNewRow Then row.Cells(3).Value = 90
         Next
@@ -355,6 +371,8 @@ Public Class GarmeriaTests
         Assert.Equal(1050.0, Cell(w.DataGridVieW_Page_DanXianYuan, 4, 0), 4)
         Assert.Equal(1002.0, Cell(w.DataGridVieW_Page_DanXianYuan, 5, 0), 4)
         Assert.Equal(997.0, Cell(w.DataGridVieW_Page_DanXianYuan, 5, 1), 4)
+        Assert.Equal({Nothing, Nothing, "所计算的点超出线路范围"}, Enumerable.Range(0, 3).Select(Function(i) w.DataGridVieW_Page_DanXianYuan(7, i).Value))
+        w.DataGridVieW_Page_DanXianYuan.Rows.RemoveAt(2)
         w.ToolStrip_Page_DanDianYuan_QieHuan.PerformClick()
         w.DataGridVieW_Page_DanXianYuan.Rows.RemoveAt(1)
         w.DataGridVieW_Page_DanXianYuan(1, 0).Value = 1030
@@ -397,6 +415,12 @@ Public Class GarmeriaTests
         IO.File.Delete(saved)
         Assert.Equal({"设计断面数据已保存"}, WithFile(saved, Sub() w.ToolStripSuiDong_SsaveDuanMian.PerformClick()))
         Assert.Equal(File.ReadAllLines(DataFile("g-sd.csv")), File.ReadAllLines(saved))
+        w.CustomDataGridView_suiDongInput(4, 0).Value = 5 : w.CustomDataGridView_suiDongInput(5, 0).Value = 5
+        w.CustomDataGridView_suiDongInput(6, 0).Value = 31.4159
+        IO.File.Delete(saved)
+        Assert.Equal({"设计断面数据已保存"}, WithFile(saved, Sub() w.ToolStripSuiDong_SsaveDuanMian.PerformClick()))
+        Assert.Equal({"1", "1,0,0,0,5,5,31.4159"}, File.ReadAllLines(saved))
+        WithFile(DataFile("g-sd.csv"), Sub() w.ToolStripSuiDong_ReadDuanMian.PerformClick())
         w.ToolStripSuiDong_InputOrCal.PerformClick()
         WithFile(DataFile("g-sdp.csv"), Sub() w.ToolStripSuiDong_ReadSiCeDian.PerformClick())
         NoMessages(Sub() w.ToolStripSuiDong_CalDuanMian.PerformClick())
@@ -410,6 +434,33 @@ Public Class GarmeriaTests
         Assert.Equal(100.0, Cell(grid, 6, 0), 3)
         Assert.Equal(2.0, Cell(grid, 7, 0), 3)
         Assert.Equal(2.0, Cell(grid, 5, 0), 3)
+        CloseWindow(w)
+    End Sub
+
+    <Fact>
+    Public Sub AutomaticSuperelevationHasNoStepWhereTheFirstSpiralsSidesStartToTurn()
+        NewMachine()
+        Dim w As New GongLuGongCheng
+        w.Show()
+        NoMessages(Sub() w.Rdb3D.PerformClick())
+        NoMessages(Sub() w.RdnZiDongBianPo.PerformClick())
+        w.DGV_PingJiaoDian.Rows.Add(1, "JD0", 0, 1000, 1000, 0, 0, 0, 0, 0)
+        w.DGV_PingJiaoDian.Rows.Add(2, "JD1", 1000, 2000, 1000, 100, 100, 500, 0, 0.06)
+        w.DGV_PingJiaoDian.Rows.Add(3, "JD2", 2000, 2000, 2000, 0, 0, 0, 0, 0)
+        w.DGV_SuQuXian.Rows.Add(1, 0, 100, 0)
+        w.DGV_SuQuXian.Rows.Add(2, 2000, 120, 0)
+        w.YaoSuLuMianKuan.Text = "15" : w.TxtLuMianKuan.Text = "0.02"
+        w.YaoSuLuJianKuan.Text = "0.75" : w.TxtLuJianPo.Text = "0.04"
+        ' ZH is at 449.18, and the outer side starts to turn 50 m on (2 * 0.02 / 0.08 * Ls).
+        For Each station In {449.0, 449.4, 499.0, 499.4}
+            For Each offset In {-3, 3}
+                w.TABZuoBiao_DGV.Rows.Add(w.TABZuoBiao_DGV.Rows.Count, station, offset, 90)
+            Next
+        Next
+        StationToCoordinates(w)
+        For Each row In {0, 1, 4, 5}
+            Assert.InRange(Cell(w.TABZuoBiao_DGV, 6, row + 2) - Cell(w.TABZuoBiao_DGV, 6, row), 0.0, 0.01)
+        Next
         CloseWindow(w)
     End Sub
 

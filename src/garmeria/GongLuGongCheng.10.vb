@@ -345,6 +345,7 @@ Partial Public Class GongLuGongCheng
         Dim juli, jvzhong As Double
         Dim Valueint As Integer
         For Valueint = 0 To Me.DataGridVieW_Page_DanXianYuan.Rows.Count - 2
+            Me.DataGridVieW_Page_DanXianYuan.CurrentCell = Me.DataGridVieW_Page_DanXianYuan.Item(0, Valueint)
 
             If Me.DanXianYuanCalFlag Then
                 '正算

@@ -474,6 +474,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTextBox_KongZi_X.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTextBox_KongZi_X.Name = "ToolStripTextBox_KongZi_X"
+        Me.ToolStripTextBox_KongZi_X.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.ToolStripTextBox_KongZi_X.Size = New System.Drawing.Size(100, 25)
         Me.ToolStripTextBox_KongZi_X.ToolTipText = "如果没有选择测站点，在此处输入测站X坐标"
         '
@@ -487,6 +488,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTextBox_KongZi_Y.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTextBox_KongZi_Y.Name = "ToolStripTextBox_KongZi_Y"
+        Me.ToolStripTextBox_KongZi_Y.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.ToolStripTextBox_KongZi_Y.Size = New System.Drawing.Size(100, 21)
         Me.ToolStripTextBox_KongZi_Y.ToolTipText = "如果没有选择测站点，在此处输入测站Y坐标"
         '
@@ -657,6 +659,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTbx_StartZhuangHao.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTbx_StartZhuangHao.Name = "ToolStripTbx_StartZhuangHao"
+        Me.ToolStripTbx_StartZhuangHao.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.ToolStripTbx_StartZhuangHao.Size = New System.Drawing.Size(100, 25)
         Me.ToolStripTbx_StartZhuangHao.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ToolStripTbx_StartZhuangHao.ToolTipText = "指量计算的起始桩号"
@@ -671,6 +674,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTbx_EndZhuangHao.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTbx_EndZhuangHao.Name = "ToolStripTbx_EndZhuangHao"
+        Me.ToolStripTbx_EndZhuangHao.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.ToolStripTbx_EndZhuangHao.Size = New System.Drawing.Size(100, 25)
         Me.ToolStripTbx_EndZhuangHao.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -684,6 +688,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTbx_PianJu.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTbx_PianJu.Name = "ToolStripTbx_PianJu"
+        Me.ToolStripTbx_PianJu.TextBox.MinimumSize = New System.Drawing.Size(50, 0)
         Me.ToolStripTbx_PianJu.Size = New System.Drawing.Size(50, 25)
         Me.ToolStripTbx_PianJu.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ToolStripTbx_PianJu.ToolTipText = "计算的位置，左负右正中心为0"
@@ -698,6 +703,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTbx_JianJu.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTbx_JianJu.Name = "ToolStripTbx_JianJu"
+        Me.ToolStripTbx_JianJu.TextBox.MinimumSize = New System.Drawing.Size(50, 0)
         Me.ToolStripTbx_JianJu.Size = New System.Drawing.Size(50, 25)
         Me.ToolStripTbx_JianJu.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ToolStripTbx_JianJu.ToolTipText = "批量计算的间距"

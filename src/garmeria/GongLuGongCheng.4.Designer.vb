@@ -93,6 +93,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTextBox_DongToXian.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTextBox_DongToXian.Name = "ToolStripTextBox_DongToXian"
+        Me.ToolStripTextBox_DongToXian.TextBox.MinimumSize = New System.Drawing.Size(50, 0)
         Me.ToolStripTextBox_DongToXian.Size = New System.Drawing.Size(50, 21)
         Me.ToolStripTextBox_DongToXian.ToolTipText = "指定隧道断面中心到线路中心距离，左-右+"
         '
@@ -241,6 +242,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTBX_ZhuiPo_YuanXingX.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTBX_ZhuiPo_YuanXingX.Name = "ToolStripTBX_ZhuiPo_YuanXingX"
+        Me.ToolStripTBX_ZhuiPo_YuanXingX.TextBox.MinimumSize = New System.Drawing.Size(85, 0)
         Me.ToolStripTBX_ZhuiPo_YuanXingX.Size = New System.Drawing.Size(85, 25)
         Me.ToolStripTBX_ZhuiPo_YuanXingX.ToolTipText = "椭圆心的X坐标"
         '
@@ -254,6 +256,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTBX_ZhuiPo_YuanXingY.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTBX_ZhuiPo_YuanXingY.Name = "ToolStripTBX_ZhuiPo_YuanXingY"
+        Me.ToolStripTBX_ZhuiPo_YuanXingY.TextBox.MinimumSize = New System.Drawing.Size(85, 0)
         Me.ToolStripTBX_ZhuiPo_YuanXingY.Size = New System.Drawing.Size(85, 25)
         Me.ToolStripTBX_ZhuiPo_YuanXingY.ToolTipText = "椭圆心的Y坐标"
         '
@@ -267,6 +270,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTBX_ZhuiPo_YuanXingH.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTBX_ZhuiPo_YuanXingH.Name = "ToolStripTBX_ZhuiPo_YuanXingH"
+        Me.ToolStripTBX_ZhuiPo_YuanXingH.TextBox.MinimumSize = New System.Drawing.Size(60, 0)
         Me.ToolStripTBX_ZhuiPo_YuanXingH.Size = New System.Drawing.Size(60, 25)
         Me.ToolStripTBX_ZhuiPo_YuanXingH.ToolTipText = "椭圆心的H高程"
         '
@@ -281,6 +285,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTBX_ZhuiPo_ab.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTBX_ZhuiPo_ab.Name = "ToolStripTBX_ZhuiPo_ab"
+        Me.ToolStripTBX_ZhuiPo_ab.TextBox.MinimumSize = New System.Drawing.Size(50, 0)
         Me.ToolStripTBX_ZhuiPo_ab.Size = New System.Drawing.Size(50, 25)
         Me.ToolStripTBX_ZhuiPo_ab.ToolTipText = "椭圆的a,b轴的比值"
         '
@@ -295,6 +300,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTBX_ZhuiPo_am.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTBX_ZhuiPo_am.Name = "ToolStripTBX_ZhuiPo_am"
+        Me.ToolStripTBX_ZhuiPo_am.TextBox.MinimumSize = New System.Drawing.Size(40, 0)
         Me.ToolStripTBX_ZhuiPo_am.Size = New System.Drawing.Size(40, 25)
         Me.ToolStripTBX_ZhuiPo_am.ToolTipText = "椭圆a方向的设计坡比，即图中的1：m中的m值"
         '
@@ -309,6 +315,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTBX_ZhuiPo_aDu.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTBX_ZhuiPo_aDu.Name = "ToolStripTBX_ZhuiPo_aDu"
+        Me.ToolStripTBX_ZhuiPo_aDu.TextBox.MinimumSize = New System.Drawing.Size(30, 0)
         Me.ToolStripTBX_ZhuiPo_aDu.Size = New System.Drawing.Size(30, 25)
         Me.ToolStripTBX_ZhuiPo_aDu.ToolTipText = "a轴方位的度值，0-359"
         '
@@ -322,6 +329,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTBX_ZhuiPo_aFen.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTBX_ZhuiPo_aFen.Name = "ToolStripTBX_ZhuiPo_aFen"
+        Me.ToolStripTBX_ZhuiPo_aFen.TextBox.MinimumSize = New System.Drawing.Size(25, 0)
         Me.ToolStripTBX_ZhuiPo_aFen.Size = New System.Drawing.Size(25, 21)
         Me.ToolStripTBX_ZhuiPo_aFen.ToolTipText = "a轴方位的分值，0-59"
         '
@@ -335,6 +343,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripTBX_ZhuiPo_aMiao.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripTBX_ZhuiPo_aMiao.Name = "ToolStripTBX_ZhuiPo_aMiao"
+        Me.ToolStripTBX_ZhuiPo_aMiao.TextBox.MinimumSize = New System.Drawing.Size(35, 0)
         Me.ToolStripTBX_ZhuiPo_aMiao.Size = New System.Drawing.Size(35, 21)
         Me.ToolStripTBX_ZhuiPo_aMiao.ToolTipText = "a轴方位的秒值，0-60"
         '
@@ -509,6 +518,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStrip_Page_DanDianYuan_QidianX.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStrip_Page_DanDianYuan_QidianX.Name = "ToolStrip_Page_DanDianYuan_QidianX"
+        Me.ToolStrip_Page_DanDianYuan_QidianX.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         Me.ToolStrip_Page_DanDianYuan_QidianX.Size = New System.Drawing.Size(80, 25)
         '
         'ToolStripLabel17
@@ -521,6 +531,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStrip_Page_DanDianYuan_QidianY.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStrip_Page_DanDianYuan_QidianY.Name = "ToolStrip_Page_DanDianYuan_QidianY"
+        Me.ToolStrip_Page_DanDianYuan_QidianY.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         Me.ToolStrip_Page_DanDianYuan_QidianY.Size = New System.Drawing.Size(80, 25)
         '
         'ToolStripLabel18
@@ -533,6 +544,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStrip_Page_DanDianYuan_QidianR.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStrip_Page_DanDianYuan_QidianR.Name = "ToolStrip_Page_DanDianYuan_QidianR"
+        Me.ToolStrip_Page_DanDianYuan_QidianR.TextBox.MinimumSize = New System.Drawing.Size(50, 0)
         Me.ToolStrip_Page_DanDianYuan_QidianR.Size = New System.Drawing.Size(50, 25)
         '
         'ToolStripLabel19
@@ -545,6 +557,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStrip_Page_DanDianYuan_ZhongDianR.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStrip_Page_DanDianYuan_ZhongDianR.Name = "ToolStrip_Page_DanDianYuan_ZhongDianR"
+        Me.ToolStrip_Page_DanDianYuan_ZhongDianR.TextBox.MinimumSize = New System.Drawing.Size(50, 0)
         Me.ToolStrip_Page_DanDianYuan_ZhongDianR.Size = New System.Drawing.Size(50, 25)
         '
         'ToolStripLabel23
@@ -558,6 +571,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStrip_Page_DanDianYuan_QidianDu.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStrip_Page_DanDianYuan_QidianDu.Name = "ToolStrip_Page_DanDianYuan_QidianDu"
+        Me.ToolStrip_Page_DanDianYuan_QidianDu.TextBox.MinimumSize = New System.Drawing.Size(30, 0)
         Me.ToolStrip_Page_DanDianYuan_QidianDu.Size = New System.Drawing.Size(30, 21)
         Me.ToolStrip_Page_DanDianYuan_QidianDu.ToolTipText = "方位角的度值，范围0-359"
         '
@@ -572,6 +586,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStrip_Page_DanDianYuan_QidianFen.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStrip_Page_DanDianYuan_QidianFen.Name = "ToolStrip_Page_DanDianYuan_QidianFen"
+        Me.ToolStrip_Page_DanDianYuan_QidianFen.TextBox.MinimumSize = New System.Drawing.Size(30, 0)
         Me.ToolStrip_Page_DanDianYuan_QidianFen.Size = New System.Drawing.Size(30, 21)
         Me.ToolStrip_Page_DanDianYuan_QidianFen.ToolTipText = "方位角分值，范围在0-59，不能是负值"
         '
@@ -586,6 +601,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStrip_Page_DanDianYuan_QidianMiao.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStrip_Page_DanDianYuan_QidianMiao.Name = "ToolStrip_Page_DanDianYuan_QidianMiao"
+        Me.ToolStrip_Page_DanDianYuan_QidianMiao.TextBox.MinimumSize = New System.Drawing.Size(40, 0)
         Me.ToolStrip_Page_DanDianYuan_QidianMiao.Size = New System.Drawing.Size(40, 21)
         Me.ToolStrip_Page_DanDianYuan_QidianMiao.ToolTipText = "方位角秒值，范围0-59.99，不能为负值"
         '
@@ -611,6 +627,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStrip_Page_DanDianYuan_QidianChang.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStrip_Page_DanDianYuan_QidianChang.Name = "ToolStrip_Page_DanDianYuan_QidianChang"
+        Me.ToolStrip_Page_DanDianYuan_QidianChang.TextBox.MinimumSize = New System.Drawing.Size(50, 0)
         Me.ToolStrip_Page_DanDianYuan_QidianChang.Size = New System.Drawing.Size(50, 21)
         Me.ToolStrip_Page_DanDianYuan_QidianChang.ToolTipText = "单线元长度"
         '

@@ -24,6 +24,8 @@ Partial Public Class GongLuGongCheng
                 CurrentWay.SaveWay(CurrentWay.Name)
                 Me.Text = "garmeria-" & CurrentWay.Name
             End If
+        Else
+            CurrentWay.SaveWay(CurrentWay.Name)
         End If
     End Sub
 

@@ -79,6 +79,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripdaditosigong_QiDianX.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripdaditosigong_QiDianX.Name = "ToolStripdaditosigong_QiDianX"
+        Me.ToolStripdaditosigong_QiDianX.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         Me.ToolStripdaditosigong_QiDianX.Size = New System.Drawing.Size(80, 25)
         Me.ToolStripdaditosigong_QiDianX.ToolTipText = "起点作为原点时的X坐标"
         '
@@ -93,6 +94,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripdaditosigong_QiDianY.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripdaditosigong_QiDianY.Name = "ToolStripdaditosigong_QiDianY"
+        Me.ToolStripdaditosigong_QiDianY.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         Me.ToolStripdaditosigong_QiDianY.Size = New System.Drawing.Size(80, 25)
         Me.ToolStripdaditosigong_QiDianY.ToolTipText = "起点作为原点时的Y坐标"
         '
@@ -112,6 +114,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripdaditosigong_QianDianX.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripdaditosigong_QianDianX.Name = "ToolStripdaditosigong_QianDianX"
+        Me.ToolStripdaditosigong_QianDianX.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         Me.ToolStripdaditosigong_QianDianX.Size = New System.Drawing.Size(80, 21)
         Me.ToolStripdaditosigong_QianDianX.ToolTipText = "使用两点计算X轴时的前点X坐标"
         '
@@ -126,6 +129,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripdaditosigong_QianDianY.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripdaditosigong_QianDianY.Name = "ToolStripdaditosigong_QianDianY"
+        Me.ToolStripdaditosigong_QianDianY.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         Me.ToolStripdaditosigong_QianDianY.Size = New System.Drawing.Size(80, 21)
         Me.ToolStripdaditosigong_QianDianY.ToolTipText = "使用两点计算X轴时的前点Y坐标"
         '
@@ -140,6 +144,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripdaditosigong_FangWuiDu.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripdaditosigong_FangWuiDu.Name = "ToolStripdaditosigong_FangWuiDu"
+        Me.ToolStripdaditosigong_FangWuiDu.TextBox.MinimumSize = New System.Drawing.Size(25, 0)
         Me.ToolStripdaditosigong_FangWuiDu.Size = New System.Drawing.Size(25, 21)
         Me.ToolStripdaditosigong_FangWuiDu.ToolTipText = "方位角的度值，范围0-359"
         '
@@ -154,6 +159,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripdaditosigong_FangWuiFen.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripdaditosigong_FangWuiFen.Name = "ToolStripdaditosigong_FangWuiFen"
+        Me.ToolStripdaditosigong_FangWuiFen.TextBox.MinimumSize = New System.Drawing.Size(25, 0)
         Me.ToolStripdaditosigong_FangWuiFen.Size = New System.Drawing.Size(25, 21)
         Me.ToolStripdaditosigong_FangWuiFen.ToolTipText = "方位角分值，范围在0-59，不能是负值"
         '
@@ -168,6 +174,7 @@ Partial Class GongLuGongCheng
         '
         Me.ToolStripdaditosigong_FangWuiMiao.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ToolStripdaditosigong_FangWuiMiao.Name = "ToolStripdaditosigong_FangWuiMiao"
+        Me.ToolStripdaditosigong_FangWuiMiao.TextBox.MinimumSize = New System.Drawing.Size(35, 0)
         Me.ToolStripdaditosigong_FangWuiMiao.Size = New System.Drawing.Size(35, 21)
         Me.ToolStripdaditosigong_FangWuiMiao.ToolTipText = "方位角秒值，范围0-59.99，不能为负值"
         '

@@ -379,13 +379,13 @@ Partial Public Class GongLuGongCheng
         xlbooks = xlapp.Workbooks.Add
         xlsheet = xlbooks.ActiveSheet
         Dim row, col As Integer
-        ' The last column and the last row are not exported. Excel cells are 1-based and row 1
+        ' The last row (the new-entry row) is not exported. Excel cells are 1-based and row 1
         ' holds the headers, so grid cell (col 0, row 0) goes to sheet cell (2, 1).
-        For col = 0 To xiangsuneirong.Columns.Count - 2
+        For col = 0 To xiangsuneirong.Columns.Count - 1
             xlsheet.Cells(1, col + 1) = xiangsuneirong.Columns(col).HeaderCell.Value
         Next col
         For row = 0 To xiangsuneirong.RowCount - 2
-            For col = 0 To xiangsuneirong.Columns.Count - 2
+            For col = 0 To xiangsuneirong.Columns.Count - 1
                 xlsheet.Cells(row + 2, col + 1) = xiangsuneirong(col, row).Value
             Next col
         Next row

@@ -331,9 +331,9 @@ Partial Public Class GongLuGongCheng
 
     End Sub
     Private Sub SuiDongDuanMian_Read(ByRef CuLiXianYuanLine As XianYuanLineWay)
-        ' With two rows or fewer, this returns before Clear, so the list keeps its previous
+        ' With fewer than two rows, this returns before Clear, so the list keeps its previous
         ' elements.
-        If Me.CustomDataGridView_suiDongInput.RowCount <= 2 Then Exit Sub
+        If Me.CustomDataGridView_suiDongInput.RowCount < 2 Then Exit Sub
         ' The list is cleared and refilled in place. An early Exit Sub leaves it holding only the
         ' rows before the bad cell.
         CuLiXianYuanLine.Clear()

@@ -473,12 +473,12 @@ Partial Public Class GongLuGongCheng
         ' at the start.
         MainFunctionAndSub.Pol(X2 - X1, Y2 - Y1, PolPol)
         txtPingJu.Text = Math.Round(PolPol(0), 6)
-        ' Fix truncates toward zero, so a negative angle keeps its sign in every part. 45.5125
-        ' gives 45°, then 30.75' gives 30', then 45".
-        DD = Fix(PolPol(1))
-        MM = (PolPol(1) - DD) * 60
-        FF = Fix(MM)
-        SS = (MM - FF) * 60
+        ' Rounded to 0.01" first, then split: 45.5125° is 163845", which gives 45°, then 30', then
+        ' 45". Fix truncates toward zero, so a negative angle keeps its sign in every part.
+        DD = Fix(Math.Round(PolPol(1) * 3600, 2) / 3600)
+        MM = Math.Round(PolPol(1) * 3600, 2) - DD * 3600
+        FF = Fix(MM / 60)
+        SS = MM - FF * 60
         TxtFanngDu.Text = DD
         TxtFanngfen.Text = FF
         TxtFanngMiao.Text = Math.Round(SS, 2)

@@ -281,7 +281,7 @@ Public Class HighWay : Inherits WayJiSuanZuHe
                             If chaogaoLine.GuoDuFangShi = ChaoGaoFangSi.PaoWuXianChaoGao Then
                                 Dim L_L0 As Double
                                 L_L0 = (LiCheng - chaogao1.Licheng) / (chaogao2.Licheng - chaogao1.Licheng)
-                                LiMianPoDu = chaogao1.LumianPoDu + (chaogao2.LumianPoDu - chaogao1.LumianPoDu) * (1 - 3 * L_L0 * L_L0 + 2 * L_L0 * L_L0 * L_L0)
+                                LiMianPoDu = chaogao1.LumianPoDu + (chaogao2.LumianPoDu - chaogao1.LumianPoDu) * (3 * L_L0 * L_L0 - 2 * L_L0 * L_L0 * L_L0)
                             Else
                                 ' Linear: slopes 2 and 6 at chainage 100 and 140 give 3 at
                                 ' chainage 110.

@@ -453,10 +453,10 @@ Public Class JiaoDianLineWay
                         ' The inner edge keeps its normal crossfall for the first TempLc of the
                         ' spiral. With LuMianHenPo 0.02, banking 0.06 and Ls 100, that is 50.
                         TempLc = (2 * LuMianHenPo / (LuMianHenPo + .ChaoGaoHenPo)) * .Ls1
-                        ZuoGong = -LuMiangKuanDu * 0.5 * LuJianHenPo + (LuMianHenPo + .ChaoGaoHenPo) / .Ls1 * _
+                        ZuoGong = -LuMiangKuanDu * 0.5 * LuMianHenPo + (LuMianHenPo + .ChaoGaoHenPo) / .Ls1 * _
                                             LuMiangKuanDu * 0.5 * (Lichengdian.Licheng - .ZHLiCheng)
                         If Lichengdian.Licheng > (.ZHLiCheng + TempLc) Then
-                            YouGong = -0.5 * LuMiangKuanDu * LuJianHenPo + LuMiangKuanDu / 2 * _
+                            YouGong = -0.5 * LuMiangKuanDu * LuMianHenPo + LuMiangKuanDu / 2 * _
                                                              (LuMianHenPo - .ChaoGaoHenPo) / (.Ls1 - TempLc) * _
                                                              (Lichengdian.Licheng - (.ZHLiCheng + TempLc))
                         Else

@@ -99,7 +99,7 @@ Module MainFunctionAndSub
             dval = Fix(DegValue) ' 取出度部分
             DegValue = (DegValue - dval) * 100 ' 取出分、秒数
 
-            fval = Fix(DegValue)
+            fval = Fix(Math.Round(DegValue, 8))
             sval = (DegValue - fval) * 100
 
             If zf = 1 Then
@@ -183,13 +183,13 @@ Module MainFunctionAndSub
         If zf = -1 Then
             RadValue = -1 * RadValue + 2 * Pi
         End If
-        leval = Math.Round(RadValue * 648000 / Pi, 2) / 3600
+        leval = Math.Round(RadValue * 648000 / Pi, 2)
 
-        dval = Fix(leval) ' 取出度整数部分
-        leval = (leval - dval) * 60
+        dval = Fix(leval / 3600) ' 取出度整数部分
+        leval = leval - dval * 3600
 
-        fval = Fix(leval) ' 取出分、秒数
-        sval = (leval - fval) * 60
+        fval = Fix(leval / 60) ' 取出分、秒数
+        sval = leval - fval * 60
         du.du = dval
         du.mm = fval
         ' Seconds are rounded to two decimals, while degrees and minutes are truncated.
