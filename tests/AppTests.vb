@@ -251,6 +251,17 @@ Public Class AppTests
         Assert.Equal(100.0, CDbl(frm.TxtZhuangHao.Text), 3)
         Assert.Equal(2.0, CDbl(frm.TxtPianJu.Text), 3)
         Assert.Equal(2.0, CDbl(frm.TxtChaoWa.Text), 3)
+        ' Horseshoe: floor at 0, walls at offsets ±5 up to 3, crown arc R 5 centred at height 3.
+        ClickOn(frm.ChkSuDuanMian)
+        Assert.Equal({"当前文件中数据已读出"}, WithFile(DataFile("a-horseshoe.csv"), Sub() frm.BtnRead.PerformClick()))
+        ClickOn(frm.ChkSuDuanMian)
+        frm.RdnDanDu.Checked = True
+        frm.TxtSiCeX.Text = "6" : frm.TxtSiCeY.Text = "0"
+        NoMessages(Sub() frm.BtnStartCal.PerformClick())
+        Assert.Equal({2.0, 6.0, 4.0, 4.0}, {frm.TxtShang, frm.TxtXia, frm.TxtZuo, frm.TxtYou}.Select(Function(b) CDbl(b.Text)))
+        frm.TxtSiCeX.Text = "1.5" : frm.TxtSiCeY.Text = "2"
+        NoMessages(Sub() frm.BtnStartCal.PerformClick())
+        Assert.Equal(3.0, CDbl(frm.TxtYou.Text), 3)
         frm.Close()
         Messages(Sub() main.Close())
     End Sub
@@ -402,6 +413,81 @@ Public Class AppTests
         ClickOn(main.CkbDuanLian)
         Enter(main, main.BtnDuanLianNext, (main.TxtDuanLianLaoZhuangHao, "600"), (main.TxtDuanLianQuZhuangHao, "610"))
         Assert.Equal(1, CInt(CurrentWay.DuanLian.Count))
+        Messages(Sub() main.Close())
+    End Sub
+
+    <Fact>
+    Public Sub NewRouteDropsTheOldRoutesChainBreak()
+        NewMachine()
+        Dim main As New FrmGongLuInput
+        main.Show()
+        main.RdnXianYuanFa.PerformClick()
+        main.RdbPingMian.PerformClick()
+        Dim gapFree = Path.Combine(Path.GetTempPath(), "app-xy.csv")
+        IO.File.WriteAllText(gapFree, IO.File.ReadAllText(DataFile("a-xy.csv")).Replace(",1260,", ",1250,"))
+        ' Station 1300 on the route with the break 1250 -> 1260, then on the same route without it.
+        For Each route In {(DataFile("a-xy.csv"), 3270.5676, 2079.7113), (gapFree, 3280.5384, 2078.948)}
+            main.MenuNewWay.PerformClick()
+            WithFile(route.Item1, Sub() main.MnuXianYuan.PerformClick())
+            WithFile(DataFile("a-su.csv"), Sub() main.MnuSuJiaoDian.PerformClick())
+            NoMessages(Sub() main.MnuLiChengToZuoBiao.PerformClick())
+            Dim frm = Application.OpenForms.OfType(Of LiChengToZuoBiao)().Single()
+            frm.TxtJiSuanLiCheng.Text = "1300" : frm.TxtJuZhong.Text = "0" : frm.TxtToolXieJiaoDu.Text = "90"
+            NoMessages(Sub() frm.BtmLichengToZuoBiao.PerformClick())
+            Assert.Equal(route.Item2, CDbl(frm.TxtToolXP.Text), 3)
+            Assert.Equal(route.Item3, CDbl(frm.TxtToolYP.Text), 3)
+            frm.Close()
+        Next
+        Messages(Sub() main.Close())
+    End Sub
+
+    <Fact>
+    Public Sub NewRouteRestartsTheNumberedLists()
+        Dim main = OpenRoute()
+        main.MenuNewWay.PerformClick()
+        main.TabCnlXianLuCanSu.SelectedTab = main.pagePingJiaoDian
+        For Each jd In {("0", "1000"), ("500", "1500")}
+            Enter(main, main.BtnNext, (main.textLicheng, jd.Item1), (main.TxtQidianX, jd.Item2), (main.TxtQidianY, "1000"),
+                  (main.TxtLs1, "0"), (main.TxtLs2, "0"), (main.TxtR, "100"))
+        Next
+        Assert.Equal({1, 2, 3}, main.CmbXuHao.Items.Cast(Of Object)().Select(Function(i) CInt(i)))
+        Messages(Sub() main.Close())
+    End Sub
+
+    <Fact>
+    Public Sub WholeMinuteAnglesAreReadAndShownExactly()
+        Dim a = Calculate.RadToDuFenMiao((1 + 1 / 60) * Math.PI / 180)
+        Assert.Equal((1L, 1L, 0.0), (a.du, a.mm, a.ss))
+        Assert.Equal((45 + 30 / 60) * Math.PI / 180, Calculate.DegToRad(45.3), 12)
+    End Sub
+
+    <Fact>
+    Public Sub AutomaticSuperelevationHasNoStepWhereTheFirstSpiralsSidesStartToTurn()
+        NewMachine()
+        Dim main As New FrmGongLuInput
+        main.Show()
+        WithFile(DataFile("a-jd.csv"), Sub() main.MnuPingJiaoDian.PerformClick())
+        WithFile(DataFile("g-su.csv"), Sub() main.MnuSuJiaoDian.PerformClick())
+        For Each choice In {main.RdnJiaoDianFa, main.Rdb3D, main.RdnZiDongBianPo}
+            choice.PerformClick()
+        Next
+        main.YaoSuLuMianKuan.Text = "15" : main.TxtLuMianKuan.Text = "0.02"
+        main.YaoSuLuJianKuan.Text = "0.75" : main.TxtLuJianPo.Text = "0.04"
+        NoMessages(Sub() main.MnuLiChengToZuoBiao.PerformClick())
+        Dim frm = Application.OpenForms.OfType(Of LiChengToZuoBiao)().Single()
+        ' ZH is at 449.18, and the outer side starts to turn 50 m on (2 * 0.02 / 0.08 * Ls).
+        Dim h As New List(Of Double)
+        For Each station In {"449.0", "449.4", "499.0", "499.4"}
+            For Each offset In {"-3", "3"}
+                frm.TxtJiSuanLiCheng.Text = station : frm.TxtJuZhong.Text = offset : frm.TxtToolXieJiaoDu.Text = "90"
+                NoMessages(Sub() frm.BtmLichengToZuoBiao.PerformClick())
+                h.Add(CDbl(frm.TxtToolH.Text))
+            Next
+        Next
+        For Each i In {0, 1, 4, 5}
+            Assert.InRange(h(i + 2) - h(i), 0.0, 0.01)
+        Next
+        frm.Close()
         Messages(Sub() main.Close())
     End Sub
 End Class

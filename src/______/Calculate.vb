@@ -105,11 +105,11 @@ Module Calculate
                 s = 1
             End If
 
-            ' Input is ddd.mmss, so 30.1530 means 30°15'30". If floating error makes a field read
-            ' 14 minutes and 99.99 seconds, minutes/60 + seconds/3600 still gives the same total.
+            ' Input is ddd.mmss, so 30.1530 means 30°15'30". The minutes are rounded before Fix, so
+            ' floating error cannot make 45.30 read 29 minutes and 99.99 seconds.
             degree = Fix(DegValue)
             DegValue = (DegValue - degree) * 100
-            minute = Fix(DegValue)
+            minute = Fix(Math.Round(DegValue, 8))
             DegValue = (DegValue - minute) * 100
             second = DegValue
 
@@ -185,16 +185,16 @@ Module Calculate
             RadValue = (-1 * RadValue) + (2 * Pi)
         End If
 
-        Mid = RadValue * 180 / Pi
-        du = Fix(Mid)
-        Mid = (Mid - du) * 60
-        fen = Fix(Mid)
-        Mid = (Mid - fen) * 60
+        Mid = Math.Round(RadValue * 648000 / Pi, 2)
+        du = Fix(Mid / 3600)
+        Mid = Mid - du * 3600
+        fen = Fix(Mid / 60)
+        Mid = Mid - fen * 60
         miao = Mid
 
         RadToDuFenMiao.du = du
         RadToDuFenMiao.mm = fen
-        ' Only the seconds are rounded, to two decimals; degrees and minutes are truncated.
+        ' The angle is rounded to 0.01" before it is split, so the seconds never show 60.
         RadToDuFenMiao.ss = Math.Round(miao, 2)
     End Function
 

@@ -11,17 +11,6 @@ Partial Public Class FrmGongLuInput
     ''' 生成对象
     ''' </summary>
     Public Sub New()
-        ' Each count starts at 1 to match the single entry ReSet adds to each numbered list.
-        lngTotalJiaoDian = 1
-        lngTotalXianYuan = 1
-        lngTotalSuJiaoDian = 1
-        lngtotalZuoChaoGao = 1
-        lngtotalYouChaoGao = 1
-        lngtotalZuoBianPo = 1
-        lngtotalYouBianPo = 1
-        lngTotalDuanLian = 1
-        lngtotalZuoPoDuanMianDian = 1
-        lngtotalYouPoDuanMianDian = 1
         LiSiLiChengPoint = New LiChengPoint
         LinSiXianYuan = New XianYuan
         CurrentYouDuanMian = New BianPoDuanMian
@@ -33,6 +22,17 @@ Partial Public Class FrmGongLuInput
     End Sub
 
     Private Sub ReSet()
+        ' Each count starts at 1 to match the single entry ReSet adds to each numbered list.
+        lngTotalJiaoDian = 1
+        lngTotalXianYuan = 1
+        lngTotalSuJiaoDian = 1
+        lngtotalZuoChaoGao = 1
+        lngtotalYouChaoGao = 1
+        lngtotalZuoBianPo = 1
+        lngtotalYouBianPo = 1
+        lngTotalDuanLian = 1
+        lngtotalZuoPoDuanMianDian = 1
+        lngtotalYouPoDuanMianDian = 1
         '清空已有的下拉框内容
         CmbXuHao.Items.Clear()
         CmbXianYuanXuHao.Items.Clear()

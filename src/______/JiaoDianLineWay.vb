@@ -531,12 +531,12 @@ Namespace 公路计算程序
                     ' has gone from −iG to +iG: 2iG/(iG + ib)·Ls. With iG = 0.02, ib = 0.06 and Ls
                     ' = 100 it is 50.
                     chaortilcheng = 2 * LuMianHenPo / (LuMianHenPo + myJiaoDian.ChaoGaoHenPo) * myJiaoDian.Ls1
-                    Start_QieXian_x1 = -LuMiangKuanDu * 0.5 * LuJianHenPo + (LuMianHenPo + myJiaoDian.ChaoGaoHenPo) / myJiaoDian.Ls1 * LuMiangKuanDu * 0.5 * (Lichengdianqiedian.Licheng - myJiaoDian.ZHLiCheng)
+                    Start_QieXian_x1 = -LuMiangKuanDu * 0.5 * LuMianHenPo + (LuMianHenPo + myJiaoDian.ChaoGaoHenPo) / myJiaoDian.Ls1 * LuMiangKuanDu * 0.5 * (Lichengdianqiedian.Licheng - myJiaoDian.ZHLiCheng)
 
                     If Lichengdianqiedian.Licheng > myJiaoDian.ZHLiCheng + chaortilcheng Then
                         ' The other side holds its height up to that point, then changes linearly
                         ' over the remaining Ls − chaortilcheng.
-                        EndQiao_QieXian_x1 = -0.5 * LuMiangKuanDu * LuJianHenPo + LuMiangKuanDu / 2 * (LuMianHenPo - myJiaoDian.ChaoGaoHenPo) / (myJiaoDian.Ls1 - chaortilcheng) * (Lichengdianqiedian.Licheng - (myJiaoDian.ZHLiCheng + chaortilcheng))
+                        EndQiao_QieXian_x1 = -0.5 * LuMiangKuanDu * LuMianHenPo + LuMiangKuanDu / 2 * (LuMianHenPo - myJiaoDian.ChaoGaoHenPo) / (myJiaoDian.Ls1 - chaortilcheng) * (Lichengdianqiedian.Licheng - (myJiaoDian.ZHLiCheng + chaortilcheng))
                     Else
                         EndQiao_QieXian_x1 = -0.5 * LuMiangKuanDu * LuMianHenPo
                     End If

@@ -587,7 +587,7 @@ Public Class SuiDong
                 BPiancha = XianFangWeiSuo(0) * Math.Cos(XianFangWei - XianFangWeiSuo(1))
                 If ShangBanHuJu >= 0 And ShangBanHuJu <= CurrXianYuan.XianYuanChang Then
                     ShangBanHuJu = ShangBanHuJu + ShangBanHuJuDidiao / 2
-                    If Math.Abs(ShangBanHuJuDidiao) < ShangBanHuJuLi Then
+                    If Math.Abs(ShangBanHuJuDidiao) < ShangBanHuJuLi And BPiancha >= 0 Then
                         BiaoJi = True
                         StruceMin = BPiancha
                         ' The first hit in the forward direction returns at once, with its forward

@@ -183,6 +183,7 @@ Public Class XianYuanLineWay
         Dim Yichang As Double
         Dim delcount As Integer
         Dim LicgShuidu As Integer
+        DuanLian.Clear()
         delcount = 1
         Eachline = New XianYuan
         For LicgShuidu = 1 To Count()
