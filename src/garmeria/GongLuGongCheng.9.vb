@@ -475,8 +475,9 @@ Partial Public Class GongLuGongCheng
         txtPingJu.Text = Math.Round(PolPol(0), 6)
         ' Rounded to 0.01" first, then split: 45.5125° is 163845", which gives 45°, then 30', then
         ' 45". Fix truncates toward zero, so a negative angle keeps its sign in every part.
-        DD = Fix(Math.Round(PolPol(1) * 3600, 2) / 3600)
-        MM = Math.Round(PolPol(1) * 3600, 2) - DD * 3600
+        SS = Math.Round(PolPol(1) * 3600, 2)
+        DD = Fix(SS / 3600)
+        MM = SS - DD * 3600
         FF = Fix(MM / 60)
         SS = MM - FF * 60
         TxtFanngDu.Text = DD
