@@ -51,7 +51,7 @@ Public Class BianPoDuanMian
             If DuanMianDian.Count <= 1 Then
                 WaOrTian = BianPoWaTian.FengJieBianPo
             Else
-                Dim Yichang As Long
+                Dim Yichang As Double
                 Dim count As Long
                 For count = 1 To DuanMianDian.Count()
                     Yichang = Yichang + DuanMianDian.Item(count).GaoCha
