@@ -184,7 +184,9 @@ Public Class BianPoJiSuan
         With DrawComA
             .FillRectangle(Abrush, New Rectangle(StartPainX, StartPainY, 宽度, 高度))
         End With
+        Abrush.Dispose()
 
+        Pen.Dispose()
         Pen = New System.Drawing.Pen(Color.MediumSlateBlue)
         ' With at least one section point there are two or more vertices, which DrawLines
         ' requires.
@@ -208,7 +210,9 @@ Public Class BianPoJiSuan
         MarkPoint(3).X = StartPainX + XRatio * (SeCeDianX - MinimumX) + 1
         MarkPoint(3).Y = StartPainY + 高度 - YRatio * (SeCeDianY - MinimumY) - 1
 
+        DrawComA.Dispose()
         DrawComA = Me.CreateGraphics
+        Pen.Dispose()
         Pen = New System.Drawing.Pen(Color.Red)
         DrawComA.DrawPolygon(Pen, MarkPoint)
 
