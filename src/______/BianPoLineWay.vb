@@ -512,12 +512,12 @@ Public Class BianPoLineWay
                             ' height 104, with target height 102, give 10 + 6 / 4 * 2 = 13.
                             TempGaoCha = .DuanMianDian(i - 1).JuZhong + System.Math.Abs(.DuanMianDian(i).JuZhong - .DuanMianDian(i - 1).JuZhong) / System.Math.Abs(.DuanMianDian(i).GaoCheng - .DuanMianDian(i - 1).GaoCheng) * System.Math.Abs(GaoCheng - .DuanMianDian(i - 1).GaoCheng)
                         Else
-                            TempGaoCha = .DuanMianDian(i - 1).JuZhong
+                            TempGaoCha = .DuanMianDian(System.Math.Max(i - 1, 1)).JuZhong
                         End If
                         ' JuZhong is taken as absolute so both sides are measured the same way. A
                         ' positive result lies further out than the slope.
                         ToDist.DaoBianPo = System.Math.Abs(JuZhong) - TempGaoCha
-                        ToDist.GaoXianJiGao = GaoCheng - .DuanMianDian(i - 1).GaoCheng
+                        ToDist.GaoXianJiGao = GaoCheng - .DuanMianDian(System.Math.Max(i - 1, 1)).GaoCheng
                         ToDist.DaoZhongXingGao = GaoCheng - .ZhongXingGaoCheng
                         GetMoveDist = True
                         Exit Function
@@ -526,7 +526,7 @@ Public Class BianPoLineWay
             End With
             ' After a For loop runs out, i is one past the last point. The target then lies beyond
             ' the last point's height, so the last segment is extended to reach it.
-            If i > TempBianPo.DuanMianDian.Count Then
+            If i > TempBianPo.DuanMianDian.Count AndAlso TempBianPo.DuanMianDian.Count > 1 Then
                 Dim j As Long = TempBianPo.DuanMianDian.Count
                 TempGaoCha = TempBianPo.DuanMianDian(j - 1).JuZhong + System.Math.Abs(TempBianPo.DuanMianDian(j).JuZhong - TempBianPo.DuanMianDian(j - 1).JuZhong) / System.Math.Abs(TempBianPo.DuanMianDian(j).GaoCheng - TempBianPo.DuanMianDian(j - 1).GaoCheng) * System.Math.Abs(GaoCheng - TempBianPo.DuanMianDian(j - 1).GaoCheng)
                 ToDist.DaoBianPo = System.Math.Abs(JuZhong) - TempGaoCha
