@@ -18,9 +18,9 @@ Public Class ComSet
             CmbCOM.Items.Add(PortName)
         Next
         ' Setting this raises SelectedIndexChanged, which already applies the index-0 defaults.
-        ' CmbCOM must hold at least one port, because index 0 is out of range on an empty list.
+        ' CmbCOM may be empty when the machine has no serial ports, so index 0 is set only if present.
         CmbTotalstation.SelectedIndex = 0
-        CmbCOM.SelectedIndex = 0
+        If CmbCOM.Items.Count > 0 Then CmbCOM.SelectedIndex = 0
         ' Index 4 is "19200" baud and index 3 is 8 data bits. These match the index-0 brand
         ' defaults and the restore button.
         CmbBaudSpeed.SelectedIndex = 4
@@ -34,7 +34,7 @@ Public Class ComSet
     ''' unchanged.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtmCOMInt.Click
-        CmbCOM.SelectedIndex = 0
+        If CmbCOM.Items.Count > 0 Then CmbCOM.SelectedIndex = 0
         CmbBaudSpeed.SelectedIndex = 4
         CmbDadaDit.SelectedIndex = 3
         CmbStopDit.SelectedIndex = 0
@@ -106,7 +106,7 @@ Public Class ComSet
     Private Sub CmbTotalstation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbTotalstation.SelectedIndexChanged
         '徕卡默认设置
         If CmbTotalstation.SelectedIndex = 0 Then
-            CmbCOM.SelectedIndex = 0
+            If CmbCOM.Items.Count > 0 Then CmbCOM.SelectedIndex = 0
             CmbBaudSpeed.SelectedIndex = 4
             CmbDadaDit.SelectedIndex = 3
             CmbStopDit.SelectedIndex = 0
@@ -115,7 +115,7 @@ Public Class ComSet
         End If
         '索佳
         If CmbTotalstation.SelectedIndex = 1 Then
-            CmbCOM.SelectedIndex = 0
+            If CmbCOM.Items.Count > 0 Then CmbCOM.SelectedIndex = 0
             CmbBaudSpeed.SelectedIndex = 3
             CmbDadaDit.SelectedIndex = 3
             CmbStopDit.SelectedIndex = 0
@@ -124,7 +124,7 @@ Public Class ComSet
         End If
         '拓普康
         If CmbTotalstation.SelectedIndex = 2 Then
-            CmbCOM.SelectedIndex = 0
+            If CmbCOM.Items.Count > 0 Then CmbCOM.SelectedIndex = 0
             CmbBaudSpeed.SelectedIndex = 0
             CmbDadaDit.SelectedIndex = 2
             CmbStopDit.SelectedIndex = 0
@@ -133,7 +133,7 @@ Public Class ComSet
         End If
         '尼康
         If CmbTotalstation.SelectedIndex = 3 Then
-            CmbCOM.SelectedIndex = 0
+            If CmbCOM.Items.Count > 0 Then CmbCOM.SelectedIndex = 0
             CmbBaudSpeed.SelectedIndex = 0
             CmbDadaDit.SelectedIndex = 2
             CmbStopDit.SelectedIndex = 0
@@ -143,7 +143,7 @@ Public Class ComSet
 
         '南方
         If CmbTotalstation.SelectedIndex = 4 Then
-            CmbCOM.SelectedIndex = 0
+            If CmbCOM.Items.Count > 0 Then CmbCOM.SelectedIndex = 0
             CmbBaudSpeed.SelectedIndex = 0
             CmbDadaDit.SelectedIndex = 3
             CmbStopDit.SelectedIndex = 0
@@ -153,7 +153,7 @@ Public Class ComSet
 
         '宾得
         If CmbTotalstation.SelectedIndex = 5 Then
-            CmbCOM.SelectedIndex = 0
+            If CmbCOM.Items.Count > 0 Then CmbCOM.SelectedIndex = 0
             CmbBaudSpeed.SelectedIndex = 3
             CmbDadaDit.SelectedIndex = 3
             CmbStopDit.SelectedIndex = 0
