@@ -73,6 +73,7 @@ Public Class DuanMianCeLiang
         Dim MySolidBrush As New SolidBrush(Color.MediumAquamarine)
         MyGraph.FillRectangle(MySolidBrush, StartPainX, StartPainY, MaxPainX, MaxPainY)
 
+        Mypen.Dispose()
         Mypen = New Pen(Color.Green)
         ' CInt rounds half to even, so with MaxPainY = 145 the axis sits at y = 72.
         MyGraph.DrawLine(Mypen, StartPainX, CInt(MaxPainY / 2), MaxPainX, CInt(MaxPainY / 2))
@@ -87,7 +88,9 @@ Public Class DuanMianCeLiang
         p(1).Y = StartPainY + 15
         p(2).X = MaxPainX / 2 + 3
         p(2).Y = StartPainY + 15
+        MySolidBrush.Dispose()
         MySolidBrush = New SolidBrush(Color.MediumSlateBlue)
+        MyGraph.Dispose()
         MyGraph = Me.CreateGraphics()
         MyGraph.FillPolygon(MySolidBrush, p)
         '==========================================================
@@ -98,6 +101,7 @@ Public Class DuanMianCeLiang
         p(2).X = MaxPainX - 10
         p(2).Y = MaxPainY / 2 + 3
         MyGraph.FillPolygon(MySolidBrush, p)
+        MySolidBrush.Dispose()
 
 
         Mypen.Dispose()
@@ -289,8 +293,8 @@ Public Class DuanMianCeLiang
         Dim MyGraph As Graphics
 
         MyGraph = Me.CreateGraphics()
-        MyGraph = Me.CreateGraphics()
 
+        Mypen.Dispose()
         Mypen = New Pen(Color.Red)
         MyGraph.DrawPolygon(Mypen, p)
 
@@ -312,9 +316,11 @@ Public Class DuanMianCeLiang
         Dim MySolidBrush As New SolidBrush(Color.MediumAquamarine)
         MyGraph.FillRectangle(MySolidBrush, StartPainX, StartPainY, MaxPainX, MaxPainY)
 
+        Mypen.Dispose()
         Mypen = New Pen(Color.PaleTurquoise)
         MyGraph.DrawLine(Mypen, StartPainX, CInt(MaxPainY / 2), MaxPainX, CInt(MaxPainY / 2))
 
+        Mypen.Dispose()
         Mypen = New Pen(Color.Green)
         MyGraph.DrawLine(Mypen, StartPainX, CInt(MaxPainY * 3 / 4), MaxPainX, CInt(MaxPainY * 3 / 4))
 
@@ -334,8 +340,10 @@ Public Class DuanMianCeLiang
         p(1).Y = MaxPainY / 2 + 10
         p(2).X = MaxPainX / 2 + 3
         p(2).Y = MaxPainY / 2 + 10
+        MySolidBrush.Dispose()
         MySolidBrush = New SolidBrush(Color.MediumSlateBlue)
         MyGraph.FillPolygon(MySolidBrush, p)
+        MySolidBrush.Dispose()
         '==========================================================
 
         Mypen.Dispose()
@@ -420,6 +428,7 @@ Public Class DuanMianCeLiang
         End If
 
         ReDim p(0)
+        Mypen.Dispose()
         Mypen = New Pen(Color.Red)
         For i = 0 To k
             ReDim Preserve p(i)
@@ -741,7 +750,7 @@ Public Class DuanMianCeLiang
         Else                                     '可计算边坡的情况
             Dim myMovetoSlope As ToDistance
             Dim MyBianPoError As BianPoError
-            KeYiJiSuanBianPo = MainProgram.CurrentWay.MoveToSlope(MyWayPoint, CDbl(TxtSiCeH.Text), myMovetoSlope, MyBianPoError)
+            KeYiJiSuanBianPo = MainProgram.CurrentWay.MoveToSlope(CDbl(TxtSiCeX.Text), CDbl(TxtSiCeY.Text), CDbl(TxtSiCeH.Text), myMovetoSlope, MyBianPoError)
             ' A zero or negative DaoBianPo shows 反中移.
             If myMovetoSlope.DaoBianPo > 0 Then
                 TxtBianPo.Text = "向中移"
@@ -798,6 +807,7 @@ Public Class DuanMianCeLiang
         Dim MyGraph As Graphics
         MyGraph = Me.CreateGraphics()
 
+        Mypen.Dispose()
         Mypen = New Pen(Color.Red)
         MyGraph.DrawPolygon(Mypen, p)
 
