@@ -405,7 +405,7 @@ Partial Public Class FrmGongLuInput
             CmbZuoBianPo.Items.Add(CmbZuoBianPo.Items.Count + 1)
             lngtotalZuoBianPo += 1
             With CurrentZuoDuanMian
-                .ID = CInt(CmbZuoBianPo.Text)
+                .ID = lngID
                 .ZhuangHao = CDbl(TxtZuoBianPoLicheng.Text)     '桩号
                 ' Index 0 to 3 maps to the four input formats. Any other index leaves the
                 ' section's current format unchanged.
@@ -433,7 +433,7 @@ Partial Public Class FrmGongLuInput
                 Exit Sub
             End If
             With CurrentWay.ZuoBianPo.Item(lngID)
-                .ID = CInt(CmbZuoBianPo.Text)
+                .ID = lngID
                 .ZhuangHao = CDbl(TxtZuoBianPoLicheng.Text)     '桩号
                 Select Case CmbZuoDuanMiaoGeShi.SelectedIndex
                     Case 0
@@ -452,7 +452,7 @@ Partial Public Class FrmGongLuInput
         ' Point numbering starts again at 1 for the section shown next.
         lngtotalZuoPoDuanMianDian = 1
         ' Advancing raises TextChanged, which shows the next section or a blank one.
-        CmbZuoBianPo.Text = CInt(CmbZuoBianPo.Text) + 1
+        CmbZuoBianPo.Text = lngID + 1
     End Sub
 
     Private Sub BtmZuoBianPoLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtmZuoBianPoLast.Click

@@ -142,12 +142,12 @@ Partial Public Class FrmGongLuInput
                 MsgBox("不能加入一个断面元素为0的断面", MsgBoxStyle.Critical)
                 Exit Sub
             End If
-            ' The combo number is added before the section's ID is read from CmbYouBianPo.Text,
-            ' and the ID comes from that text.
+            ' The combo number is added before the section is stored, and the ID is the number
+            ' read from CmbYouBianPo.Text, 1 when it is empty.
             CmbYouBianPo.Items.Add(CmbYouBianPo.Items.Count + 1)
             lngtotalYouBianPo = lngtotalYouBianPo + 1
             With CurrentYouDuanMian
-                .ID = CInt(CmbYouBianPo.Text)
+                .ID = YouBianPoIndex
                 .ZhuangHao = CDbl(TxtYouBianPoLicheng.Text)
                 ' SelectedIndex 0 to 3 map in order to the four DuanMianGeShi values. With no
                 ' selection (-1), ShuRuGeShi keeps whatever value the object already had.
@@ -172,7 +172,7 @@ Partial Public Class FrmGongLuInput
                 Exit Sub
             End If
             With CurrentWay.YouBianPo.Item(YouBianPoIndex)
-                .ID = CInt(CmbYouBianPo.Text)
+                .ID = YouBianPoIndex
                 .ZhuangHao = CDbl(TxtYouBianPoLicheng.Text)
                 Select Case CmbYouDuanMiaoGeShi.SelectedIndex
                     Case 0
@@ -190,7 +190,7 @@ Partial Public Class FrmGongLuInput
         lngtotalYouPoDuanMianDian = 1
         ' Advancing the section number fires CmbyouBianPo_TextChanged. That handler loads the next
         ' saved section, or resets the fields for a new one.
-        CmbYouBianPo.Text = CInt(CmbYouBianPo.Text) + 1
+        CmbYouBianPo.Text = YouBianPoIndex + 1
     End Sub
     Private Sub BtmyouBianPoLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtmYouBianPoLast.Click
         CmbYouBianPo.Text = CInt(CmbYouBianPo.Text) - 1
