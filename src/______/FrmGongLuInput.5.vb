@@ -407,6 +407,7 @@ Partial Public Class FrmGongLuInput
         Dim tshDataArray() As String
         Dim CurrentPingJiaoDian As PingJiaoDian
         Dim tshCurrentLine As Long
+        Dim tshNewPoints As New System.Collections.Generic.List(Of PingJiaoDian)
         ' Filter order: CSV first, then txt, dat and all files.
         FileOpen1.Filter = "CSV(逗号分隔)  (*.Csv)|*.csv|文本文件  (*.txt)|*.TXT|数据文件  (*.Dat)|*.Dat|所有文件  (*.* )|*.*"
         FileOpen1.ShowDialog()
@@ -429,8 +430,6 @@ Partial Public Class FrmGongLuInput
             ' Existing points are cleared only after a positive count has been read. A count of 0
             ' or less leaves the current points untouched.
             If Linedate > 0 Then
-                CurrentWay.PingJiaoDian.Clear()
-                lngTotalJiaoDian = 1
                 For lngindex = 1 To Linedate
                     CurrentPingJiaoDian = New PingJiaoDian
                     tshDataString = myfile.ReadLine
@@ -442,8 +441,8 @@ Partial Public Class FrmGongLuInput
                     ' QuanJiaKuan, ChaoGaoHenPo.
                     tshDataArray = Split(tshDataString, ",", -1, CompareMethod.Text)
                     tshCurrentLine = tshCurrentLine + 1
-                    ' Any unparsable field stops the import at this line. Points read before it
-                    ' stay in the list, and the old list has already been cleared.
+                    ' Any unparsable field stops the import at this line. The old list has not
+                    ' been cleared yet, so the current points stay as they were.
                     Try
                         With CurrentPingJiaoDian
                             .ID = CInt(tshDataArray(0))
@@ -461,6 +460,14 @@ Partial Public Class FrmGongLuInput
                         MsgBox("文件中第" & tshCurrentLine & "行格式有错")
                         Exit Sub
                     End Try
+                    tshNewPoints.Add(CurrentPingJiaoDian)
+                Next
+                CurrentWay.PingJiaoDian.Clear()
+                lngTotalJiaoDian = 1
+                CmbXuHao.Items.Clear()
+                CmbXuHao.Items.Add(1)
+                CmbXuHao.Text = "1"
+                For Each CurrentPingJiaoDian In tshNewPoints
                     ' A new number is appended only while CmbXuHao's number matches
                     ' lngTotalJiaoDian, which is reset to 1 per import.
                     If CInt(CmbXuHao.Text) = lngTotalJiaoDian Then
