@@ -172,6 +172,9 @@ Partial Public Class FrmGongLuInput
                 If lngTotal01 > 0 Then
                     CurrentWay.PingJiaoDian.Clear()
                     lngTotalJiaoDian = 1
+                    CmbXuHao.Items.Clear()
+                    CmbXuHao.Items.Add(1)
+                    CmbXuHao.Text = "1"
                     For i = 1 To lngTotal01
                         PJD = New PingJiaoDian
                         strLine = .ReadLine
@@ -193,10 +196,9 @@ Partial Public Class FrmGongLuInput
                             .QuanJiaKuan = strRowData(8)
                             .ChaoGaoHenPo = strRowData(9)
                         End With
-                        ' The counter restarts at 1, so items are added only while the combo text
-                        ' keeps pace with it. Example: text "1" with one item and 3 rows gives
-                        ' items 2, 3, 4 and text "4". If the text starts elsewhere, no items are
-                        ' added but the text still advances one per row.
+                        ' The counter and the combo restart at 1, so items are added while the
+                        ' combo text keeps pace with the counter. Example: 3 rows give items 2, 3,
+                        ' 4 and text "4".
                         If CInt(CmbXuHao.Text) = lngTotalJiaoDian Then
                             CmbXuHao.Items.Add(CmbXuHao.Items.Count + 1)
                             lngTotalJiaoDian = lngTotalJiaoDian + 1
@@ -213,6 +215,9 @@ Partial Public Class FrmGongLuInput
                 If lngTotal01 > 0 Then
                     CurrentWay.XianYuan.Clear()
                     lngTotalXianYuan = 1
+                    CmbXianYuanXuHao.Items.Clear()
+                    CmbXianYuanXuHao.Items.Add(1)
+                    CmbXianYuanXuHao.Text = "1"
                     For i = 1 To lngTotal01
                         XianYuanPoint = New XianYuan
                         strLine = .ReadLine
@@ -280,6 +285,9 @@ Partial Public Class FrmGongLuInput
                 If lngTotal01 > 0 Then
                     CurrentWay.SuJiaoDian.Clear()
                     lngTotalSuJiaoDian = 1
+                    cmbSujiaoDianXuHao.Items.Clear()
+                    cmbSujiaoDianXuHao.Items.Add(1)
+                    cmbSujiaoDianXuHao.Text = "1"
                     For i = 1 To lngTotal01
                         SuQuXianPoint = New SuQuXian
                         strLine = .ReadLine
@@ -310,6 +318,9 @@ Partial Public Class FrmGongLuInput
                 If lngTotal01 > 0 Then
                     CurrentWay.ZuoChaoGao.Clear()
                     lngtotalZuoChaoGao = 1
+                    CmbChaoGaoZuo.Items.Clear()
+                    CmbChaoGaoZuo.Items.Add(1)
+                    CmbChaoGaoZuo.Text = "1"
                     For i = 1 To lngTotal01
                         Dim Chaogao As ChaoGaoYuanSu
                         Chaogao = New ChaoGaoYuanSu
@@ -345,6 +356,9 @@ Partial Public Class FrmGongLuInput
                 If lngTotal01 > 0 Then
                     CurrentWay.YouChaoGao.Clear()
                     lngtotalYouChaoGao = 1
+                    CmbChaoGaoYou.Items.Clear()
+                    CmbChaoGaoYou.Items.Add(1)
+                    CmbChaoGaoYou.Text = "1"
                     For i = 1 To lngTotal01
                         Dim Chaogao As ChaoGaoYuanSu
                         Chaogao = New ChaoGaoYuanSu
@@ -383,6 +397,9 @@ Partial Public Class FrmGongLuInput
                 If lngTotal01 > 0 Then
                     CurrentWay.ZuoBianPo.Clear()
                     lngtotalZuoBianPo = 1
+                    CmbZuoBianPo.Items.Clear()
+                    CmbZuoBianPo.Items.Add(1)
+                    CmbZuoBianPo.Text = "1"
                     Dim HeShu As Long
                     For i = 1 To lngTotal01
                         BianPo = New BianPoDuanMian
@@ -434,6 +451,9 @@ Partial Public Class FrmGongLuInput
                 If lngTotal01 > 0 Then
                     CurrentWay.YouBianPo.Clear()
                     lngtotalYouBianPo = 1
+                    CmbYouBianPo.Items.Clear()
+                    CmbYouBianPo.Items.Add(1)
+                    CmbYouBianPo.Text = "1"
                     Dim HeShu As Long
                     For i = 1 To lngTotal01
                         BianPo = New BianPoDuanMian
@@ -484,6 +504,9 @@ Partial Public Class FrmGongLuInput
                 ' start of the handler.
                 If lngTotal01 > 0 Then
                     lngTotalDuanLian = 1
+                    CmbDuanLian.Items.Clear()
+                    CmbDuanLian.Items.Add(1)
+                    CmbDuanLian.Text = "1"
                     For k = 1 To lngTotal01
                         DuanLianPoint = New DuanLian
 
