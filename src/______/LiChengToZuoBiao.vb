@@ -216,6 +216,7 @@ Public Class LiChengToZuoBiao
                         CbmStationPoint.Text = CurrentSelectStation.ItmeName
                     Catch ex As Exception
                         MsgBox("文件中第" & PointCounter & "行格式有错")
+                        TotalConPointNum = StationColl.Count
                         Exit Sub
                     End Try
                 Loop
@@ -299,9 +300,10 @@ Public Class LiChengToZuoBiao
                 dlg.ShowDialog()
                 ConPointFileName = dlg.FileName
             End If
-            ' Cancelling the save dialog leaves the points unsaved and returns before
-            ' FrmGongLuInput is shown.
+            ' Cancelling the save dialog leaves the points unsaved, and FrmGongLuInput is
+            ' still shown.
             If ConPointFileName = "" Then
+                FrmGongLuInput.Show()
                 Exit Sub
             Else
                 Using mywriter As New IO.StreamWriter(ConPointFileName)
