@@ -15,6 +15,7 @@ Module MainProgram
         NumInputForm.TxtNumInput.Text = InTextBox.Text
         NumInputForm.ShowDialog()
         InputNum = NumInputForm.TxtNumInput.Text
+        NumInputForm.Dispose()
 
     End Function
 End Module
