@@ -202,6 +202,8 @@ Public Class SuiDong
         ' Empty text is treated as node 1.
         If CmbJieDian.Text = "" Then
             lngJieDian = 1
+        ElseIf Not IsNumeric(CmbJieDian.Text) Then
+            Exit Sub
         Else
             lngJieDian = CInt(CmbJieDian.Text)
         End If
@@ -349,6 +351,9 @@ Public Class SuiDong
             If LngID > 0 Then
                 DongDuanMian.Clear()
                 lngTotalXianYuan = 1
+                CmbJieDian.Items.Clear()
+                CmbJieDian.Items.Add(1)
+                CmbJieDian.Text = CmbJieDian.Items.Count
                 For J = 1 To LngID
                     CurrXianYuan = New XianYuan
                     CurrLine = Sr.ReadLine
@@ -415,6 +420,8 @@ Public Class SuiDong
         Dim MyGrap As Graphics = Me.CreateGraphics
         Dim MyFillBrush As New SolidBrush(Color.MediumAquamarine)
         MyGrap.FillRectangle(MyFillBrush, New Rectangle(0, 0, MaxWidth, MaxHeight))
+        MyFillBrush.Dispose()
+        MyPen.Dispose()
         MyPen = New Pen(Color.MediumSlateBlue)     '在外面重新定义一个画笔，这个是设置环境色的
         Dim Dian(0) As Dian
         Dim ADian(0) As Point
