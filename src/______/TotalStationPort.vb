@@ -184,10 +184,15 @@ Public Class TotalStationPort
                         ' Fields are split on single spaces. Field 4 goes to Y and field 5 to x.
                         ' Each keeps its last 17 characters and is divided by 1000, so
                         ' "...0001234567" becomes 1234.567.
-                        Me.VarPoint.ID = Microsoft.VisualBasic.Right(CurrentLineStr(0), 10)
-                        Me.VarPoint.Y = CDbl(Microsoft.VisualBasic.Right(CurrentLineStr(4), 17)) / 1000
-                        Me.VarPoint.x = CDbl(Microsoft.VisualBasic.Right(CurrentLineStr(5), 17)) / 1000
-                        Me.VarPoint.H = CDbl(Microsoft.VisualBasic.Right(CurrentLineStr(6), 17)) / 1000
+                        Try
+                            Me.VarPoint.ID = Microsoft.VisualBasic.Right(CurrentLineStr(0), 10)
+                            Me.VarPoint.Y = CDbl(Microsoft.VisualBasic.Right(CurrentLineStr(4), 17)) / 1000
+                            Me.VarPoint.x = CDbl(Microsoft.VisualBasic.Right(CurrentLineStr(5), 17)) / 1000
+                            Me.VarPoint.H = CDbl(Microsoft.VisualBasic.Right(CurrentLineStr(6), 17)) / 1000
+                        Catch ex As Exception
+                            message = ""
+                            Exit Sub
+                        End Try
 
                         message = ""
                         RaiseEvent GetedCoor()
@@ -262,6 +267,7 @@ Public Class TotalStationPort
                                 Else : miScale = 10000
                                 End If
                                 message = Mid(message, i, Microsoft.VisualBasic.Len(message) - i)
+                                i = 1
                                 Exit For
                             End If
                         Next
@@ -321,16 +327,16 @@ Public Class TotalStationPort
                         If Mid(message, i, 1) = "X" Then
                             message = Mid(message, i, Microsoft.VisualBasic.Len(message))
                             Dim j As Integer
-                            j = i + 4
+                            j = 1 + 4
                             Do
                                 X_Coor = X_Coor + Mid(message, j, 1)
                                 j = j + 1
-                            Loop While (Mid(message, j, 1) <> "Y")
+                            Loop While (Mid(message, j, 1) <> "Y") AndAlso (j <= Microsoft.VisualBasic.Len(message))
                             j = j + 4
                             Do
                                 Y_Coor = Y_Coor + Mid(message, j, 1)
                                 j = j + 1
-                            Loop While (Mid(message, j, 1) <> "Z")
+                            Loop While (Mid(message, j, 1) <> "Z") AndAlso (j <= Microsoft.VisualBasic.Len(message))
                             j = j + 4
                             Do
                                 Z_Coor = Z_Coor + Mid(message, j, 1)
