@@ -163,7 +163,7 @@ Public Class XianYuanLineWay
             BiaoGao.Licheng = BiaoGao.Licheng + LiChaFare * 0.5
         Loop Until Math.Abs(LiChaFare) < 0.001
         Pol_rad(BiaoGao.x - JiShuanDianX, BiaoGao.y - JiShuanDianY, S)
-        If Math.Sin(BiaoGao.RightFaxian - 90 - S(1)) >= 0 Then
+        If Math.Sin(BiaoGao.RightFaxian - 1.570796326794895 - S(1)) >= 0 Then
             FuShengCandidate = 1
         Else
             FuShengCandidate = -1
@@ -207,8 +207,9 @@ Public Class XianYuanLineWay
                 End If
             End If
 
-            ' Stores the element back at its ID position.
-            Add(Eachline)
+            ' Stores the element back at its position.
+            Mcol.Add(Eachline, , , LicgShuidu)
+            Mcol.Remove(LicgShuidu)
         Next
 
         ' Listeners are told once, after the pass, if any break exists.
