@@ -73,7 +73,7 @@ Partial Public Class ZuoBiaoJiSuan
                 ' Degrees, minutes and seconds are summed as decimal degrees, then turned into
                 ' radians. Example: 30°15'36" gives 30 + 15/60 + 36/3600 = 30.26°, which is about
                 ' 0.52814 rad.
-                FangWei = (AngleDu + angleFen / 60# + angleMiao / 3600#) * 3.14159265358979 / 180#
+                FangWei = (AngleDu + If(AngleDu < 0, -1#, 1#) * (angleFen / 60# + angleMiao / 3600#)) * 3.14159265358979 / 180#
             End If
         End If
 
@@ -161,7 +161,7 @@ Partial Public Class ZuoBiaoJiSuan
                 AngleDu = CDbl(Me.TxtXuanZuanDu.Text)
                 angleFen = CDbl(Me.TxtXuanZuanFen.Text)
                 angleMiao = CDbl(Me.TxtXuanZuanMiao.Text)
-                FangWei = (AngleDu + angleFen / 60# + angleMiao / 3600#) * 3.14159265358979 / 180#
+                FangWei = (AngleDu + If(AngleDu < 0, -1#, 1#) * (angleFen / 60# + angleMiao / 3600#)) * 3.14159265358979 / 180#
             End If
         End If
 

@@ -88,8 +88,9 @@ Partial Public Class GongLuGongCheng
 
 
             ' Degrees, minutes and seconds are converted to radians. For example, 30°15'36" = 30 +
-            ' 15/60 + 36/3600 = 30.26°, which is about 0.52814 rad.
-            FangWeiHuDu = ((du + fen / 60 + miao / 3600) * 3.14159265358979 / 180)
+            ' 15/60 + 36/3600 = 30.26°, which is about 0.52814 rad; minutes and seconds take the
+            ' sign of the degrees.
+            FangWeiHuDu = ((du + If(du < 0, -1, 1) * (fen / 60 + miao / 3600)) * 3.14159265358979 / 180)
         End If
 
 
