@@ -167,7 +167,7 @@ Public Class BianPoDuanMian
     ''' <remarks></remarks>
     Public ReadOnly Property WaOrTian() As BianPoWaTian
         Get
-            Dim mvarpartgaocha As Long
+            Dim mvarpartgaocha As Double
             Dim mvarpart As Long
             Dim mvarcount As Long
             ' With fewer than two points there is no second point to compare, so the result is
