@@ -178,7 +178,6 @@ Partial Public Class GongLuGongCheng
                 CurrentWay.SaveWay(CurrentWay.Name)
             End If
         End If
-        MyBase.Finalize()
     End Sub
 
 #Region "主要控件的事件"
