@@ -183,9 +183,10 @@ Partial Public Class GongLuGongCheng
 
     Private Sub RdnXianYuanFa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdnXianYuanFa.Click
         RdnZiDongBianPo.Enabled = False
-        ' Setting Checked from code does not raise Click, so RdnSouDongBianPo_Click does not run
-        ' here and the superelevation mode and grid columns 8 and 9 stay as they were.
+        ' Setting Checked from code does not raise Click, so RdnSouDongBianPo_Click is called
+        ' here to set the superelevation mode and grid columns 8 and 9 for manual slope.
         RdnSouDongBianPo.Checked = True
+        RdnSouDongBianPo_Click(sender, e)
         LBILuMianPo.Enabled = False
         TxtLuMianKuan.Enabled = False
         LbiLuMianKuan.Enabled = False
