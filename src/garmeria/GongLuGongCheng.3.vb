@@ -265,10 +265,13 @@ Partial Public Class GongLuGongCheng
                     bianPianDMD = New BianPoDuanMian()
                     str1 = ReadPoint.ReadLine
                     ' Each slope section is a header row, then a line holding its point count,
-                    ' then that many point rows. This count is converted outside any Catch and
-                    ' does not advance CountAll, so a non-numeric value raises out of the handler
-                    ' instead of showing the line message.
-                    intshuliang = ReadPoint.ReadLine
+                    ' then that many point rows. This count does not advance CountAll, and a
+                    ' non-numeric value shows the line message.
+                    Try
+                        intshuliang = ReadPoint.ReadLine
+                    Catch ex As Exception
+                        MsgBox("文件中第" & CountAll & "行格式有错", , Me.Text) : Exit Sub
+                    End Try
                     strMen = Split(str1, ",", , CompareMethod.Text)
                     CountAll += 1
                     With bianPianDMD
@@ -351,9 +354,13 @@ Partial Public Class GongLuGongCheng
                 Dim intshuliang As Integer : Dim state As DuanMianGeShi : Dim DuanMia As DuanMiaoDian
                 For i As Integer = 1 To CountLine
                     bianPianDMD = New BianPoDuanMian()
-                    ' As on the left side, the header row is followed by a point-count line that
-                    ' is converted outside any Catch.
-                    str1 = ReadPoint.ReadLine : intshuliang = ReadPoint.ReadLine
+                    ' As on the left side, the header row is followed by a point-count line.
+                    str1 = ReadPoint.ReadLine
+                    Try
+                        intshuliang = ReadPoint.ReadLine
+                    Catch ex As Exception
+                        MsgBox("文件中第" & CountAll & "行格式有错", , Me.Text) : Exit Sub
+                    End Try
                     strMen = Split(str1, ",", , CompareMethod.Text) : CountAll += 1
                     With bianPianDMD
                         Try
