@@ -19,12 +19,15 @@ Partial Public Class GongLuGongCheng
         Dim abursh As SolidBrush
 
         If DongDuanMian.Count = 0 Then
+            pijie.Dispose()
             Return
         End If
 
         Gr = PictureBox_SuiDongDuanMian.CreateGraphics
         abursh = New SolidBrush(Drawing.Color.MediumAquamarine)
         Gr.FillRectangle(abursh, New Rectangle(Drawing.Point.Empty, PictureBox_SuiDongDuanMian.Size))
+        abursh.Dispose()
+        pijie.Dispose()
         pijie = New Pen(Color.MediumSlateBlue)
         ReDim PanDuanDuanMianTu(0)
 
@@ -122,7 +125,7 @@ Partial Public Class GongLuGongCheng
         Dim XiaoBan() As Dian
         Dim ShiCeX, ShiCeY As Double
         Dim I, J As Integer
-        ReDim XiaoBan(0), PolArray(1)
+        ReDim XiaoBan(-1), PolArray(1)
         Dim LiSiGausNumber As Double
         Dim LiChengMax As Double
         Dim YianYuanBuChang As Double
@@ -311,11 +314,14 @@ Partial Public Class GongLuGongCheng
         Gr = PictureBox_SuiDongDuanMian.CreateGraphics
         abursh = New SolidBrush(Color.MediumAquamarine)
         Gr.FillRectangle(abursh, New Rectangle(Drawing.Point.Empty, PictureBox_SuiDongDuanMian.Size))
+        abursh.Dispose()
 
+        pijie.Dispose()
         pijie = New Pen(Color.MediumSlateBlue)
         Gr.DrawPolygon(pijie, NewPoint)
 
         ReDim NewPoint(3)
+        pijie.Dispose()
         pijie = New Pen(Color.Red)
 
         For i = 0 To XiaoBan.Length - 1
