@@ -529,21 +529,21 @@ Partial Class GongLuGongCheng
         'ToolXianYuan
         '
         Me.ToolXianYuan.Name = "ToolXianYuan"
-        Me.ToolXianYuan.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.ToolXianYuan.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
         Me.ToolXianYuan.Size = New System.Drawing.Size(213, 22)
         Me.ToolXianYuan.Text = "读线元数据(&X)"
         '
         'ToolSuJiaoDian
         '
         Me.ToolSuJiaoDian.Name = "ToolSuJiaoDian"
-        Me.ToolSuJiaoDian.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.ToolSuJiaoDian.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.ToolSuJiaoDian.Size = New System.Drawing.Size(213, 22)
         Me.ToolSuJiaoDian.Text = "读竖交点数据(&S)"
         '
         'ToolChaoGao
         '
         Me.ToolChaoGao.Name = "ToolChaoGao"
-        Me.ToolChaoGao.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.ToolChaoGao.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.ToolChaoGao.Size = New System.Drawing.Size(213, 22)
         Me.ToolChaoGao.Text = "读超高数据(&C)"
         '
@@ -611,14 +611,14 @@ Partial Class GongLuGongCheng
         'CalPingLiangJiSuan
         '
         Me.CalPingLiangJiSuan.Name = "CalPingLiangJiSuan"
-        Me.CalPingLiangJiSuan.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.CalPingLiangJiSuan.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Alt) Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
         Me.CalPingLiangJiSuan.Size = New System.Drawing.Size(207, 22)
         Me.CalPingLiangJiSuan.Text = "批量计算坐标(&P)"
         '
         'CalSuiDaoKongZhi
         '
         Me.CalSuiDaoKongZhi.Name = "CalSuiDaoKongZhi"
-        Me.CalSuiDaoKongZhi.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.CalSuiDaoKongZhi.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Alt) Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.CalSuiDaoKongZhi.Size = New System.Drawing.Size(207, 22)
         Me.CalSuiDaoKongZhi.Text = "隧道超欠控制(&S)"
         '
@@ -646,7 +646,7 @@ Partial Class GongLuGongCheng
         'CalDanXianYuan
         '
         Me.CalDanXianYuan.Name = "CalDanXianYuan"
-        Me.CalDanXianYuan.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.CalDanXianYuan.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Alt) Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
         Me.CalDanXianYuan.Size = New System.Drawing.Size(207, 22)
         Me.CalDanXianYuan.Text = "单线元计算  (&X)"
         '
