@@ -178,7 +178,7 @@ Namespace garmeria
             Loop While Math.Abs(mvarcha) >= 0.001
 
             MainFunctionAndSub.Pol_rad(returnpoint.x - JiShuanDianX, returnpoint.y - JiShuanDianY, Spol)
-            If Math.Sin(returnpoint.RightFaxian - 90 - Spol(1)) >= 0 Then
+            If Math.Sin(returnpoint.RightFaxian - Math.PI / 2 - Spol(1)) >= 0 Then
                 Mvarsign = 1
             Else
                 Mvarsign = -1
