@@ -73,6 +73,9 @@ Public Class AppTests
         Assert.Equal("1000", main.TxtXianYuanQiDianZhuangHao.Text)
         Assert.Equal({"文件中第1行格式有错"}, WithFile(DataFile("bad.csv"), Sub() main.MnuSuJiaoDian.PerformClick()))
         WithFile(DataFile("g-jd.csv"), Sub() main.MnuPingJiaoDian.PerformClick())
+        Dim faulty = Path.GetTempFileName()
+        IO.File.WriteAllLines(faulty, {"2", IO.File.ReadAllLines(DataFile("g-jd.csv"))(1), "2,JD1,1000,x"})
+        Assert.Equal({"文件中第3行格式有错"}, WithFile(faulty, Sub() main.MnuPingJiaoDian.PerformClick()))
         WithFile(DataFile("g-su.csv"), Sub() main.MnuSuJiaoDian.PerformClick())
         WithFile(DataFile("a-cg.csv"), Sub() main.MnuChaoGao.PerformClick())
         Assert.Equal(2, CInt(CurrentWay.PingJiaoDian.Count))
@@ -120,6 +123,12 @@ Public Class AppTests
         Assert.Equal(Math.Sqrt(50 ^ 2 + 7 ^ 2), CDbl(frm.TxtDistance.Text), 3)
         Messages(Sub() frm.Close())
         Assert.Equal(3, IO.File.ReadAllLines(points).Length)
+        IO.File.WriteAllLines(points, {IO.File.ReadAllLines(points)(0), "bad"})
+        NoMessages(Sub() main.MnuLiChengToZuoBiao.PerformClick())
+        frm = Application.OpenForms.OfType(Of LiChengToZuoBiao)().Single()
+        Assert.Equal({"文件中第2行格式有错"}, WithFile(points, Sub() ClickOn(frm.ChkReadStation)))
+        NoMessages(Sub() frm.Close())
+        Assert.Equal(2, IO.File.ReadAllLines(points).Length)
         For Each f In Application.OpenForms.OfType(Of FrmGongLuInput)().ToList()
             Messages(Sub() f.Close())
         Next
@@ -142,6 +151,8 @@ Public Class AppTests
         Assert.Equal(0, CInt(CurrentWay.PingJiaoDian.Count))
         Assert.Equal("", CurrentWay.Name)
         WithFile(second, Sub() main.MnuOpenOldLine.PerformClick())
+        WithFile(second, Sub() main.MnuOpenOldLine.PerformClick())
+        Assert.Equal({"3", "3"}, {main.CmbXuHao.Text, CStr(main.CmbXuHao.Items.Count)})
         Assert.Equal(2, CInt(CurrentWay.PingJiaoDian.Count))
         Assert.Equal(2000.0, CDbl(CurrentWay.PingJiaoDian(2).x), 6)
         Assert.Equal(2, CInt(CurrentWay.SuJiaoDian.Count))
@@ -215,6 +226,13 @@ Public Class AppTests
         frm.TxtChangeX.Text = "1000" : frm.TxtChangeY.Text = "1010"
         NoMessages(Sub() frm.BtmDaDiCal.PerformClick())
         Assert.Equal({"10", "0"}, {frm.TxtResultX.Text, frm.TxtResultY.Text})
+        frm.ChkYongJiaoDu.Checked = True
+        Dim rotated = Function(du As String)
+                          frm.TxtXuanZuanDu.Text = du : frm.TxtXuanZuanFen.Text = "30" : frm.TxtXuanZuanMiao.Text = "0"
+                          NoMessages(Sub() frm.BtmSiGongCal.PerformClick())
+                          Return {frm.TxtResultX.Text, frm.TxtResultY.Text}
+                      End Function
+        Assert.Equal(rotated("329"), rotated("-30"))
 
         frm.TabControTool.SelectedIndex = 3
         frm.TxtZhuiPoXo.Text = "1000" : frm.TxtZhuiPoYo.Text = "1000" : frm.TxtZhuiPoHo.Text = "100"
@@ -297,6 +315,11 @@ Public Class AppTests
         Assert.Equal(200.0, CDbl(frm.TxtZhuangHao.Text), 3)
         Assert.Equal(12.0, Math.Abs(CDbl(frm.TxtPianJu.Text)), 3)
         Assert.Equal({"4", "-3", "-4"}, {frm.TxtChaoWa.Text, frm.TxtJuFirstGao.Text, frm.TxtJuZhongGao.Text})
+        Dim section As New BianPoDuanMian
+        For Each gaoCha In {0.4, 0.4}
+            section.DuanMianDian.Add(New DuanMiaoDian With {.ID = section.DuanMianDian.Count + 1, .GaoCha = gaoCha})
+        Next
+        Assert.Equal(BianPoWaTian.WaFangBianPo, section.WaOrTian)
         frm.Close()
         Messages(Sub() main.Close())
     End Sub

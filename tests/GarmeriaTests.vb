@@ -87,6 +87,10 @@ Public Class GarmeriaTests
         StationToCoordinates(w)
         Assert.Equal(1100.0, Cell(w.TABZuoBiao_DGV, 4, 0), 4)
         Assert.Equal(1005.0, Cell(w.TABZuoBiao_DGV, 5, 0), 4)
+        Dim shortcuts = GetType(GongLuGongCheng).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Select(Function(m) TryCast(m.GetValue(w), ToolStripMenuItem)).Where(Function(m) m IsNot Nothing AndAlso m.ShortcutKeys <> Keys.None).Select(Function(m) m.ShortcutKeys).ToList()
+        Assert.Equal(shortcuts.Count, shortcuts.Distinct().Count())
+        Assert.DoesNotContain(Keys.Control Or Keys.C, shortcuts)
+        Assert.DoesNotContain(Keys.Control Or Keys.X, shortcuts)
         Dim prompt = Messages(Sub() w.Close()).Single()
         Assert.StartsWith("你修改了当前线路", prompt)
     End Sub
@@ -349,6 +353,12 @@ Public Class GarmeriaTests
         NoMessages(Sub() w.ToolStripCBXdaditosigong_Cal.PerformClick())
         Assert.Equal(1000.0, Cell(w.CustomDataGridView_DaDiToSiGong, 3, 0), 4)
         Assert.Equal(1010.0, Cell(w.CustomDataGridView_DaDiToSiGong, 4, 0), 4)
+        Dim rotated = Function(du As String)
+                          w.ToolStripdaditosigong_FangWuiDu.Text = du : w.ToolStripdaditosigong_FangWuiFen.Text = "30"
+                          NoMessages(Sub() w.ToolStripCBXdaditosigong_Cal.PerformClick())
+                          Return {Math.Round(Cell(w.CustomDataGridView_DaDiToSiGong, 3, 0), 6), Math.Round(Cell(w.CustomDataGridView_DaDiToSiGong, 4, 0), 6)}
+                      End Function
+        Assert.Equal(rotated("329"), rotated("-30"))
         CloseWindow(w)
     End Sub
 

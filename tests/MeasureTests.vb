@@ -80,6 +80,9 @@ Public Class MeasureTests
             Sub(f)
                 Assert.Equal(102.0, CDbl(f.TxtSiCeH.Text), 3)
                 Assert.Equal(4.0, Math.Abs(CDbl(f.TxtPianJu.Text)), 3)
+                f.TxtSuoCeZhuanHao.Text = "200" : f.TxtSiCeX.Text = "1200" : f.TxtSiCeY.Text = "1012" : f.TxtSiCeH.Text = "98"
+                NoMessages(Sub() f.BtnStartCal.PerformClick())
+                Assert.Equal("4", f.TxtDaoBianJu.Text)
             End Sub)
     End Sub
 

@@ -34,6 +34,7 @@ Public Class StationLineTests
             (TotalStation.TOTALSTATION_Leica, "*110001+0000000000000007 21.324+0000000000000000 22.324+0000000009000000 31..00+0000000000000000 81..00+0000000004000456 82..00+0000000003000123 83..00+0000000000012500 "),
             (TotalStation.TOTALSTATION_SuiJia, "Ed,0,0,0,3000.123,4000.456,12.5"),
             (TotalStation.TOTALSTATION_South, "U+3000123+4000456+12500" & ChrW(3)),
+            (TotalStation.TOTALSTATION_South, "??U+3000123+4000456+12500" & ChrW(3)),
             (TotalStation.TOTALSTATION_BinDe, "X = 3000.123 Y = 4000.456 Z = 12.5")}
         For Each c In good
             point = Nothing
@@ -43,9 +44,11 @@ Public Class StationLineTests
             Assert.Equal(12.5, point.H, 6)
             Assert.Empty(texts)
         Next
-        For Each c In {(TotalStation.TOTALSTATION_SuiJia, "Ed,0,0,0,abc,4000.456,12.5"), (TotalStation.TOTALSTATION_BinDe, "X = abc Y = 4000.456 Z = 12.5")}
+        For Each c In {(TotalStation.TOTALSTATION_SuiJia, "Ed,0,0,0,abc,4000.456,12.5"), (TotalStation.TOTALSTATION_BinDe, "X = abc Y = 4000.456 Z = 12.5"), (TotalStation.TOTALSTATION_BinDe, "X = 3000.123")}
             Assert.Equal(0, Read(c.Item1, c.Item2, point, texts))
             Assert.Equal({"坐标有错，请重新测量"}, texts)
         Next
+        Assert.Equal(0, Read(TotalStation.TOTALSTATION_Leica, "*110001+0000000000000007 21.324+0000000000000000", point, texts))
+        Assert.Empty(texts)
     End Sub
 End Class
