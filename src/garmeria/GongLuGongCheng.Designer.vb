@@ -887,10 +887,10 @@ Partial Class GongLuGongCheng
         Me.PnlJiaKuan.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.PnlJiaKuan.Controls.Add(Me.RdnGaoCiJiaKuan)
         Me.PnlJiaKuan.Controls.Add(Me.RdnXianXingJiaoKuan)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
+        InitializeRouteTablesLayout()
+        InitializeStationCoordinatesLayout()
+        InitializeTunnelAndConeSlopeLayout()
+        InitializeSiteCoordinatesLayout()
     End Sub
 
 End Class
