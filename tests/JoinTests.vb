@@ -1,6 +1,6 @@
 Imports 公路计算程序
 
-''' <summary>What the build issue joins: the keypad and the total-station port dialog.</summary>
+''' <summary>What the program joins: the keypad and the total-station port dialog.</summary>
 Public Class JoinTests
     <Fact>
     Public Sub KeypadValueComesBackAndDoesNotReopen()
