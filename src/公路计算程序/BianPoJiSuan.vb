@@ -210,8 +210,6 @@ Public Class BianPoJiSuan
         MarkPoint(3).X = StartPainX + XRatio * (SeCeDianX - MinimumX) + 1
         MarkPoint(3).Y = StartPainY + 高度 - YRatio * (SeCeDianY - MinimumY) - 1
 
-        DrawComA.Dispose()
-        DrawComA = Me.CreateGraphics
         Pen.Dispose()
         Pen = New System.Drawing.Pen(Color.Red)
         DrawComA.DrawPolygon(Pen, MarkPoint)

@@ -90,8 +90,6 @@ Public Class DuanMianCeLiang
         p(2).Y = StartPainY + 15
         MySolidBrush.Dispose()
         MySolidBrush = New SolidBrush(Color.MediumSlateBlue)
-        MyGraph.Dispose()
-        MyGraph = Me.CreateGraphics()
         MyGraph.FillPolygon(MySolidBrush, p)
         '==========================================================
         p(0).X = MaxPainX
