@@ -207,9 +207,6 @@ Public Class XianYuanLineWay
                 End If
             End If
 
-            ' Stores the element back at its position.
-            Mcol.Add(Eachline, , , LicgShuidu)
-            Mcol.Remove(LicgShuidu)
         Next
 
         ' Listeners are told once, after the pass, if any break exists.
