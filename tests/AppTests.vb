@@ -92,6 +92,13 @@ Public Class AppTests
         Assert.Equal(1625.0, CDbl(frm.TxtToolXP.Text), 3)
         Assert.Equal(1005.0, CDbl(frm.TxtToolYP.Text), 3)
         Assert.Equal(106.25 + 5 * 2.625 / 100, CDbl(frm.TxtToolH.Text), 4)
+        ' At the last section's station, and with that section alone, the right side has its 6%.
+        frm.TxtJiSuanLiCheng.Text = "1000"
+        NoMessages(Sub() frm.BtmLichengToZuoBiao.PerformClick())
+        Assert.Equal(110 + 5 * 6 / 100, CDbl(frm.TxtToolH.Text), 4)
+        Dim one As New ChaoGaoLineWay
+        one.Add(New ChaoGaoYuanSu With {.ID = 1, .Licheng = 1000, .LuMianKuan = 7.5, .LumianPoDu = 6})
+        Assert.Equal(5 * 6 / 100, one.GetGaoCha(1000, 5), 6)
         frm.Close()
         Messages(Sub() main.Close())
     End Sub
@@ -489,8 +496,12 @@ Public Class AppTests
         NewMachine()
         Dim main As New FrmGongLuInput
         main.Show()
-        WithFile(DataFile("a-jd.csv"), Sub() main.MnuPingJiaoDian.PerformClick())
-        WithFile(DataFile("g-su.csv"), Sub() main.MnuSuJiaoDian.PerformClick())
+        Dim widened = Path.Combine(Path.GetTempPath(), "app-jd.csv")
+        IO.File.WriteAllText(widened, IO.File.ReadAllText(DataFile("a-jd.csv")).Replace(",500,0,", ",500,1,"))
+        WithFile(widened, Sub() main.MnuPingJiaoDian.PerformClick())
+        Dim longer = Path.Combine(Path.GetTempPath(), "app-su.csv")
+        IO.File.WriteAllText(longer, IO.File.ReadAllText(DataFile("g-su.csv")).Replace("2,1000,110,", "2,2000,120,"))
+        WithFile(longer, Sub() main.MnuSuJiaoDian.PerformClick())
         For Each choice In {main.RdnJiaoDianFa, main.Rdb3D, main.RdnZiDongBianPo}
             choice.PerformClick()
         Next
@@ -510,6 +521,23 @@ Public Class AppTests
         For Each i In {0, 1, 4, 5}
             Assert.InRange(h(i + 2) - h(i), 0.0, 0.01)
         Next
+        NoMessages(Sub()
+            ' At the curve's HZ the point is the one just before it.
+            Dim hz = CurrentWay.PingJiaoDian(2).HZLiCheng
+            Dim atHz = CurrentWay.GetWayCoordinates(New LiChengPoint With {.Licheng = hz}, Math.PI / 2)
+            Dim nearHz = CurrentWay.GetWayCoordinates(New LiChengPoint With {.Licheng = hz - 0.000001}, Math.PI / 2)
+            Assert.Equal(nearHz.x, atHz.x, 3) : Assert.Equal(nearHz.y, atHz.y, 3)
+            ' Linear widening 1 on the second spiral, 25 m before HZ, about either axis.
+            main.RdnXianXingJiaoKuan.PerformClick()
+            For Each axis In {main.RdnZongXingZhuan, main.RdnNeiBianZhuan}
+                axis.PerformClick()
+                frm.Close()
+                NoMessages(Sub() main.MnuLiChengToZuoBiao.PerformClick())
+                frm = Application.OpenForms.OfType(Of LiChengToZuoBiao)().Single()
+                Dim p = CurrentWay.GetWayCoordinates(New LiChengPoint With {.Licheng = hz - 25}, Math.PI / 2, 3)
+                Assert.Equal(0.25, p.ZuoJiaKuan + p.YouJiaKuan, 6)
+            Next
+        End Sub)
         frm.Close()
         Messages(Sub() main.Close())
     End Sub

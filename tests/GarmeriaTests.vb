@@ -134,12 +134,15 @@ Public Class GarmeriaTests
         w.TABZuoBiao_DGV.Rows.Add(1, 100, 5, 90)
         w.TABZuoBiao_DGV.Rows.Add(2, 100, -5, 90)
         w.TABZuoBiao_DGV.Rows.Add(3, 625, 5, 90)
+        w.TABZuoBiao_DGV.Rows.Add(4, 1000, 5, 90)
         NoMessages(Sub() w.RdnGaoCiChaoGao.PerformClick())
         StationToCoordinates(w)
         Assert.Equal(101 - 0.15, Cell(w.TABZuoBiao_DGV, 6, 0), 4)
         Assert.Equal(101 + 0.1, Cell(w.TABZuoBiao_DGV, 6, 1), 4)
         ' A quarter into the parabolic rise from -3 to 5: -3 + 8 * (3/16 - 2/64) = -1.75.
         Assert.Equal(106.25 - 5 * 0.0175, Cell(w.TABZuoBiao_DGV, 6, 2), 4)
+        ' At the last section's station the right side has its 5%.
+        Assert.Equal(110 + 5 * 0.05, Cell(w.TABZuoBiao_DGV, 6, 3), 4)
         CloseWindow(w)
     End Sub
 
@@ -310,6 +313,12 @@ Public Class GarmeriaTests
         w.ToolStrip1.Items("ToolStripTextBox_KongZi_Y").Text = "990"
         Assert.Equal({"当前测站点已加入为控制点"}, Messages(Sub() w.ToolStripTextBox_JiaRu.PerformClick()))
         Assert.Equal(3, w.ToolStripComboBoxKongZhiDian.Items.Count)
+        ' A file with a bad line is not overwritten when the page loses focus.
+        Dim points = Path.Combine(Path.GetTempPath(), "g-points.csv")
+        IO.File.WriteAllLines(points, {IO.File.ReadAllLines(DataFile("g-kz.csv"))(0), "bad"})
+        Assert.Equal({"文件中第2行格式有错"}, WithFile(points, Sub() w.ToolStripTextBox_ReadPoint.PerformClick()))
+        NoMessages(Sub() GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.Page_ZuoBiao, {EventArgs.Empty}))
+        Assert.Equal(2, IO.File.ReadAllLines(points).Length)
         CloseWindow(w)
     End Sub
 
@@ -470,6 +479,15 @@ Public Class GarmeriaTests
         StationToCoordinates(w)
         For Each row In {0, 1, 4, 5}
             Assert.InRange(Cell(w.TABZuoBiao_DGV, 6, row + 2) - Cell(w.TABZuoBiao_DGV, 6, row), 0.0, 0.01)
+        Next
+        ' At the curve's HZ, which the line works out within a few units of its last digit from
+        ' the one the IP gives, the point is the one just before it.
+        Dim way As HighWay = Member(w, "CurrentWay")
+        Dim hz = BitConverter.DoubleToInt64Bits(way.PingJiaoDian.Item(2).HZLiCheng)
+        Dim nearHz = way.GetWayCoordinates(New LiChengPoint With {.Licheng = BitConverter.Int64BitsToDouble(hz) - 0.000001}, Math.PI / 2, True)
+        For k = -64 To 64
+            Dim atHz = way.GetWayCoordinates(New LiChengPoint With {.Licheng = BitConverter.Int64BitsToDouble(hz + k)}, Math.PI / 2, True)
+            Assert.Equal(nearHz.x, atHz.x, 3) : Assert.Equal(nearHz.y, atHz.y, 3)
         Next
         CloseWindow(w)
     End Sub

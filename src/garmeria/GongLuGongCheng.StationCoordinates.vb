@@ -180,15 +180,15 @@ Partial Public Class GongLuGongCheng
             TABZuoBiao_DGV(1, i).Value = Math.Round(CurrentWay.DuanLian.LiChengToZhuangHao(CurrentLiChengPoint.Licheng), 4)
             TABZuoBiao_DGV(2, i).Value = Math.Round(CurrentLiChengPoint.PianJu, 4)
             If CurrentWay.PinMianJiSuan = True Then
-                CurrentLiChengPoint = CurrentWay.GetWayCoordinates(CurrentLiChengPoint, 90, True)
+                CurrentLiChengPoint = CurrentWay.GetWayCoordinates(CurrentLiChengPoint, Math.PI / 2, True)
                 TABZuoBiao_DGV(6, i).Value = "没有计算高程"
             End If
             If CurrentWay.PinMianAndCenter = True Then
-                CurrentLiChengPoint = CurrentWay.GetWayCoordinates(CurrentLiChengPoint, 90)
+                CurrentLiChengPoint = CurrentWay.GetWayCoordinates(CurrentLiChengPoint, Math.PI / 2)
                 TABZuoBiao_DGV(6, i).Value = Math.Round(CurrentLiChengPoint.H, 4)
             End If
             If CurrentWay.PinMian3D = True Then
-                CurrentLiChengPoint = CurrentWay.GetWayCoordinates(CurrentLiChengPoint, 90, CurrentLiChengPoint.PianJu)
+                CurrentLiChengPoint = CurrentWay.GetWayCoordinates(CurrentLiChengPoint, Math.PI / 2, CurrentLiChengPoint.PianJu)
                 TABZuoBiao_DGV(6, i).Value = Math.Round(CurrentLiChengPoint.PianJuH, 4)
             End If
             If CurrentWay.PinMianFangFa = FangFa.JiaoDian Then
@@ -287,8 +287,7 @@ Partial Public Class GongLuGongCheng
                     ToolStripComboBoxKongZhiDian.Text = CurrentSelectStation.ItmeName
                 Catch ex As Exception
                     MsgBox("文件中第" & CStr(i) & "行格式有错", , Me.Text)
-                    ' Leaving here skips the count update at the end, so TotalConPointNum keeps
-                    ' its earlier value.
+                    TotalConPointNum = StationColl.Count
                     Exit Sub
                 End Try
             Loop

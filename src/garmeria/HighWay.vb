@@ -256,16 +256,16 @@ Public Class HighWay : Inherits WayJiSuanZuHe
                 GetGaoCha = 0
             Else
                 If chaogaoLine.Count = 1 Then
-                    chaogao1 = chaogaoLine.Item(jianrennding)
-                    GetGaoCha = Math.Abs(JuZhongXian) * LiMianPoDu / 100
+                    chaogao1 = chaogaoLine.Item(1)
+                    GetGaoCha = Math.Abs(JuZhongXian) * chaogao1.LumianPoDu / 100
                     GetGaoCha = GetGaoCha
                 Else
                     ' Sections must be sorted by increasing Licheng. The first interval with
-                    ' chaogao1 <= LiCheng < chaogao2 is used.
+                    ' chaogao1 <= LiCheng < chaogao2 is used; the last one also takes its end.
                     For jianrennding = 1 To chaogaoLine.Count - 1
                         chaogao1 = chaogaoLine.Item(jianrennding)
                         chaogao2 = chaogaoLine.Item(jianrennding + 1)
-                        If (LiCheng >= chaogao1.Licheng And LiCheng < chaogao2.Licheng) Then
+                        If (LiCheng >= chaogao1.Licheng And LiCheng < chaogao2.Licheng) Or (jianrennding = chaogaoLine.Count - 1 And LiCheng = chaogao2.Licheng) Then
                             If chaogaoLine.JiaKuanGuoDu = JiaKuanFangsi.XianXIng Then
                                 jiakuan = chaogao1.LuMianKuan + (chaogao2.LuMianKuan - chaogao1.LuMianKuan) / (chaogao2.Licheng - chaogao1.Licheng) * (LiCheng - chaogao1.Licheng)
                             Else

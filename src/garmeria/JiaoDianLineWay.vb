@@ -338,7 +338,7 @@ Public Class JiaoDianLineWay
         Loop
         ' Past the last curve, the line runs straight from the last HZ to the final point.
         If Not ZhaoDao Then
-            If Licheng > ZHListent And Licheng <= Me.ZhongDianLiCheng Then
+            If Licheng >= ZHListent And Licheng <= Me.ZhongDianLiCheng Then
                 Call Pol(JD1.x - ZHx, JD1.y - ZHy, DD)
                 FangXiang = DD(1)
                 FaXianJiao = DD(1) + 90

@@ -117,16 +117,16 @@ Public Class ChaoGaoLineWay
 
         If Me.Count = 1 Then
             Xiangyuan1 = Item(1)
-            GetGaoCha = Math.Abs(JuZhongXian) * LuMIanPoDu / 100
+            GetGaoCha = Math.Abs(JuZhongXian) * Xiangyuan1.LumianPoDu / 100
             Exit Function
         End If
 
         ' Uses the section pair whose span, from the first chainage up to but not including the
-        ' second, holds the chainage.
+        ' second, holds the chainage; the last pair also holds its end chainage.
         For Index = 1 To Me.Count - 1
             Xiangyuan1 = Item(Index)
             Xiangyuan2 = Item(Index + 1)
-            If LiCheng >= Xiangyuan1.Licheng And LiCheng < Xiangyuan2.Licheng Then
+            If (LiCheng >= Xiangyuan1.Licheng And LiCheng < Xiangyuan2.Licheng) Or (Index = Me.Count - 1 And LiCheng = Xiangyuan2.Licheng) Then
                 If JiaKuanGuoDu = JiaKuanFangsi.XianXIng Then '如果是线性加宽，则用两点直线插入法
                     JiaJei = Xiangyuan1.LuMianKuan + (Xiangyuan2.LuMianKuan - Xiangyuan1.LuMianKuan) / (Xiangyuan2.Licheng - Xiangyuan1.Licheng) * (LiCheng - Xiangyuan1.Licheng)
                 Else '如果是过度直线加宽，则用过度曲线插入法

@@ -383,7 +383,7 @@ Namespace 公路计算程序
             ' After a full loop JiaoDian_i1 is the last IP, so this is the final tangent from the
             ' last HZ to the route end.
             If Not IsFound Then   '如果里程超出最后一个线元,最后再判断
-                If Licheng > last_zhongdian_licheng And Licheng <= ZhongDianLiCheng Then    '凡是在曲线外的都可用原来的算法。
+                If Licheng >= last_zhongdian_licheng And Licheng <= ZhongDianLiCheng Then    '凡是在曲线外的都可用原来的算法。
                     Calculate.Pol(JiaoDian_i1.x - last_zhongdian_x, JiaoDian_i1.y - last_zhongdian_y, yuanLiCheng)   '求出上一曲线终点到交点的方向角，切线的起点到这一曲线上的点的方向角，必定已知第一曲线的起点到这一交点的方向角靠不住
                     QieXian_faXian_orientation = yuanLiCheng(1)
                     Last_QieXian_faXian_orientation = yuanLiCheng(1) + 90
@@ -573,7 +573,7 @@ Namespace 公路计算程序
 
 
                     If JiaKuanGuoDu = JiaKuanFangsi.XianXIng Then
-                        EndQiao_L = myJiaoDian.QuanJiaKuan / myJiaoDian.Ls2 * (myJiaoDian.YHLiCheng - Lichengdianqiedian.Licheng)
+                        EndQiao_L = myJiaoDian.QuanJiaKuan / myJiaoDian.Ls2 * (myJiaoDian.HZLiCheng - Lichengdianqiedian.Licheng)
                     Else
                         EndQiao_L = (4 * ((myJiaoDian.HZLiCheng - Lichengdianqiedian.Licheng) / myJiaoDian.Ls2) ^ 3 - 3 * ((myJiaoDian.HZLiCheng - Lichengdianqiedian.Licheng) / myJiaoDian.Ls2) ^ 4) * myJiaoDian.QuanJiaKuan
                     End If
@@ -747,7 +747,7 @@ Namespace 公路计算程序
                     EndQiao_QieXian_x2 = -0.5 * LuMiangKuanDu * LuMianHenPo
                     EndQiao_L = 0
                     If JiaKuanGuoDu = JiaKuanFangsi.XianXIng Then
-                        StartQiao_L = myJiaoDian.QuanJiaKuan / myJiaoDian.Ls2 * (myJiaoDian.YHLiCheng - Lichengdianqiedian.Licheng)
+                        StartQiao_L = myJiaoDian.QuanJiaKuan / myJiaoDian.Ls2 * (myJiaoDian.HZLiCheng - Lichengdianqiedian.Licheng)
                     Else
                         StartQiao_L = (4 * ((myJiaoDian.HZLiCheng - Lichengdianqiedian.Licheng) / myJiaoDian.Ls2) ^ 3 - 3 * ((myJiaoDian.HZLiCheng - Lichengdianqiedian.Licheng) / myJiaoDian.Ls2) ^ 4) * myJiaoDian.QuanJiaKuan
                     End If
